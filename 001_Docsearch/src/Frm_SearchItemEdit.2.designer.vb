@@ -1,0 +1,53 @@
+Partial Class Frm_SearchItemEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label42 As Label
+    Friend WithEvents lbx_Item8 As ListBox
+    Friend WithEvents lbx_Item7 As ListBox
+    Friend WithEvents lbx_Item6 As ListBox
+    Friend WithEvents lbx_Item5 As ListBox
+    Friend WithEvents lbx_Item4 As ListBox
+    Friend WithEvents lbx_Item3 As ListBox
+    Friend WithEvents lbx_Item2 As ListBox
+    Friend WithEvents lbx_Item1 As ListBox
+    Friend WithEvents Label64 As Label
+    Friend WithEvents GroupBox24 As GroupBox
+    Friend WithEvents lb_ItemName1 As Label
+    Friend WithEvents cbx_Item1 As ComboBox
+    Friend WithEvents cbx_Item2 As ComboBox
+    Friend WithEvents cbx_Item3 As ComboBox
+    Friend WithEvents cbx_Item4 As ComboBox
+    Friend WithEvents cbx_Item5 As ComboBox
+    Friend WithEvents cbx_Item6 As ComboBox
+    Friend WithEvents lb_ItemName8 As Label
+    Friend WithEvents cbx_Item7 As ComboBox
+    Friend WithEvents lb_ItemName7 As Label
+    Friend WithEvents cbx_Item8 As ComboBox
+    Friend WithEvents lb_ItemName6 As Label
+    Friend WithEvents lb_ItemName2 As Label
+    Friend WithEvents lb_ItemName5 As Label
+    Friend WithEvents lb_ItemName3 As Label
+    Friend WithEvents lb_ItemName4 As Label
+    Friend WithEvents Grp_KeyLayout As GroupBox
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents txb_chr1 As TextBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents rbt_cbx5 As RadioButton
+    Friend WithEvents rbt_Date5 As RadioButton
+    Friend WithEvents rbt_txbC5 As RadioButton
+    Friend WithEvents rbt_txbN5 As RadioButton
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents rbt_cbx6 As RadioButton
+    Friend WithEvents rbt_Date6 As RadioButton
+    Friend WithEvents rbt_txbC6 As RadioButton
+    Friend WithEvents rbt_txbN6 As RadioButton
+    Friend WithEvents GroupBox12 As GroupBox
+    Friend WithEvents rbt_cbx7 As RadioButton
+    Friend WithEvents rbt_Date7 As RadioButton
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frm_SearchItemEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbt_txbC7 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbN7 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_cbx8 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Date8 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbN8 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbC8 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_dspoff5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_dspon5 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_dspoff6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_dspon6 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_dspoff7 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_dspon7 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents txb_chr5 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_chr7 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_chr8 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_chr6 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_ItemName8 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_ItemName6 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_ItemName7 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_ItemName5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_dspoff8 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_dspon8 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_cbx1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Date1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbC1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbN1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_cbx2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Date2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbC2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbN2 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_cbx3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Date3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbC3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_txbN3 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+End Class

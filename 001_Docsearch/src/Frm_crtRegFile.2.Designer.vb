@@ -1,0 +1,65 @@
+Partial Class Frm_crtRegFile
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents btn_RegSaveFile As Button
+    Friend WithEvents txb_RegSaveFile As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txb_RegDocFolder As TextBox
+    Friend WithEvents btn_RegDocFolder As Button
+    Friend WithEvents lbx_RegFileName As ListBox
+    Friend WithEvents cbx_DocKind As ComboBox
+    Friend WithEvents LB_IndexText As Label
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents btn_Rtn_m As PictureBox
+    Friend WithEvents btn_Rtn As PictureBox
+    Friend WithEvents btn_PutRegSaveFile As Button
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents FolderBrowserDialog1 As FolderBrowserDialog
+    Friend WithEvents lb_lbx_RegFileName_Count As Label
+    Friend WithEvents cbx_FileOpen As CheckBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents LB_DBFname As Label
+    Friend WithEvents lb_DocKindMsg As Label
+    Friend WithEvents Errmsg1 As Label
+    Friend WithEvents Infomsg1 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents btn_fileAppend As Button
+    Friend WithEvents btn_DocReg As Button
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents lb_RegDocFilePath As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents rbt_FileReg As RadioButton
+    Friend WithEvents rbt_DocReg As RadioButton
+    Friend WithEvents lb_RegSelect As Label
+    Friend WithEvents Column7 As DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As DataGridViewTextBoxColumn
+    Friend WithEvents Column14 As DataGridViewTextBoxColumn
+    Friend WithEvents Column15 As DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As DataGridViewTextBoxColumn
+    Friend WithEvents btn_fileDelete As Button
+    Friend WithEvents Label8 As Label
+    Friend WithEvents lbx_filepaths As ListBox
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents btn_PutRegSaveFile_m As Button
+    Friend WithEvents btn_DocReg_m As Button
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents lb_RegSaveFile_Count As Label
+    Friend WithEvents btn_Update As Button
+    Friend WithEvents grp_ScanDoc As GroupBox
+    Friend WithEvents btn_Clear_m As PictureBox
+    Friend WithEvents btn_Clear As PictureBox
+    Friend WithEvents txb_Item8S As TextBox
+    Friend WithEvents txb_Item7S As TextBox
+    Friend WithEvents txb_Item6S As TextBox
+
+End Class
