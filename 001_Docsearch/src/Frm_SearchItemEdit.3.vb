@@ -40,7 +40,7 @@ Partial Public Class Frm_SearchItemEdit
         Try
             ' If reading the CSV fails, the error is swallowed and the box stays empty, because
             ' Items was cleared above and this loop never runs.
-            Call StackDBlist(DocKindfile, DocKindlist)
+            Call Master.StackDBlist(DocKindfile, DocKindlist)
             For Each sb As String In DocKindlist
                 Me.cbx_DocKind.Items.Add(sb)
             Next

@@ -8,7 +8,7 @@ Public Class Frm_main
     Public syscommon As New StfSystemcommon.getcommon
     Public ctlini As New CynoLor.GetSystemCtlini
     Public iniproc As New Docserchinitial.DocSearchinitial
-    Public ZalviniaReg As New ZalviniaRegOpe.ZalviniaRegOpe
+    Public ZalviniaReg As New TssRegOpe.TssRegOpe
     Public strencript As New licenseencr.licenseencr
     Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
     Public ProductInfo As String = "DocSearch V3L20R16"
@@ -264,7 +264,7 @@ Public Class Frm_main
         Dim licensekey1, licensekey2, lickey1enc As String
 
         SetZalviniaProductName()
-        ZalviniaReg.GetZalviniaRegAll(ZalviniaProductName, RegVersion, RegLicenseInfo, RegFirstDate)
+        ZalviniaReg.GetTssRegAll(ZalviniaProductName, RegVersion, RegLicenseInfo, RegFirstDate)
         ' An empty registry version marks a first run, so the first-use date is written only then.
         ' SetRegVersion below runs on every start, so this test must stay before it or the first
         ' date would never be recorded.
