@@ -1,0 +1,129 @@
+Imports System.Text
+Imports Microsoft.Win32
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Shared test helpers: a fresh HOME with the program's settings, and a pump that answers the
+''' modal dialogs and message boxes the program opens.
+''' </summary>
+Public Module TestEnv
+    Public ReadOnly SJis As Encoding = Encoding.GetEncoding("shift_jis")
+    Public Home As String
+    ''' <summary>Texts of the message boxes answered so far.</summary>
+    Public Messages As New List(Of String)
+    ''' <summary>How message boxes are answered.</summary>
+    Public MsgAnswer As DialogResult = DialogResult.OK
+    Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private WithEvents Ticker As Timer
+
+    Public ReadOnly Property AppData As String
+        Get
+            Return Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        End Get
+    End Property
+
+    Public ReadOnly Property IniFolder As String
+        Get
+            Return AppData & "\Fenvibex\docsearch\ini"
+        End Get
+    End Property
+
+    ''' <summary>A fresh HOME and registry; nothing of the program's settings yet.</summary>
+    Public Function NewHome() As String
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Home = Path.Combine(Path.GetTempPath(), "dstest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Home)
+        Environment.SetEnvironmentVariable("HOME", Home)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Home, ".config"))
+        Registry.CurrentUser.DeleteSubKeyTree("Software\Fenvibex", False)
+        Messages.Clear()
+        Handlers.Clear()
+        If Ticker IsNot Nothing Then Ticker.Dispose()
+        Ticker = Nothing
+        MsgAnswer = DialogResult.OK
+        Return Home
+    End Function
+
+    ''' <summary>A fresh HOME with the settings the setup wizard writes, and their folders.</summary>
+    Public Sub NewInstalledHome()
+        NewHome()
+        For Each d As String In {"env", "log", "root", "db", "scan"}
+            Directory.CreateDirectory(Dir(d))
+        Next
+        Directory.CreateDirectory(IniFolder)
+        File.WriteAllLines(IniFolder & "\SystemCommon.ini", {"[RkSystemCommon_Input]",
+            "SysteminiFolder=""" & IniFolder & """", "SystemEnvFolder=""" & Dir("env") & """",
+            "SystemLogFolder=""" & Dir("log") & """"}, SJis)
+        File.WriteAllLines(IniFolder & "\SystemCtl.ini", {"[DocSearchCtl_Input]", "CtlMode=Exec",
+            "StorageRootPath=""" & Dir("root") & """", "DBFolderPath=""" & Dir("db") & """",
+            "ScanFolderPath=""" & Dir("scan") & """", "ScanPop=0", "CheckNewVersion=0"}, SJis)
+    End Sub
+
+    ''' <summary>A folder of the test's HOME.</summary>
+    Public Function Dir(name As String) As String
+        Return Path.Combine(Home, name)
+    End Function
+
+    ''' <summary>Runs act on the next shown form of type T (a modal dialog the code opens).</summary>
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(CType(f, T))))
+        AnswerMessages(MsgAnswer)
+    End Sub
+
+    ''' <summary>Answers message boxes with the given result until the test ends.</summary>
+    Public Sub AnswerMessages(Optional answer As DialogResult = DialogResult.OK)
+        MsgAnswer = answer
+        If Ticker Is Nothing Then
+            Ticker = New Timer With {.Interval = 50}
+            Ticker.Start()
+        End If
+    End Sub
+
+    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse f.IsDisposed Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(MessageText(f))
+                f.DialogResult = MsgAnswer
+                Continue For
+            End If
+            Dim h = Handlers.FirstOrDefault(Function(p) p.Key.IsInstanceOfType(f))
+            If h.Key IsNot Nothing Then
+                Handlers.Remove(h)
+                h.Value.Invoke(f)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Function MessageText(f As Form) As String
+        Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
+    End Function
+
+    ''' <summary>Lets the message loop run until cond holds or the time runs out.</summary>
+    Public Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 10000) As Boolean
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do Until cond()
+            If sw.ElapsedMilliseconds > ms Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>Calls a form's private member by name (handlers and routines).</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim m = target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        If args.Length = 0 AndAlso m.GetParameters().Length = 2 Then args = {target, EventArgs.Empty}
+        Return m.Invoke(target, args)
+    End Function
+
+    ''' <summary>Reads a form's private field by name.</summary>
+    Public Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(target)
+    End Function
+End Module
