@@ -56,7 +56,7 @@ Public Class Frm_EvtSet
         clear_MessageArea()
 
         'System_ini_Folderの設定が画面で行われる前にSystemcommon.iniを参照する必要がある
-        If System.IO.File.Exists(SysComPath & "\Systemcommon.ini") Then
+        If System.IO.File.Exists(SysComPath & "\SystemCommon.ini") Then
             Get_SystemCommon()
         Else
             ' A missing file is written with default AppData folders, then read back the same way
@@ -162,7 +162,7 @@ Public Class Frm_EvtSet
             ' FileMode.Create needs the folder to exist.
             System.IO.Directory.CreateDirectory(SysComPath)
         End If
-        Dim OutputFile As String = SysComPath & "\Systemcommon.ini"
+        Dim OutputFile As String = SysComPath & "\SystemCommon.ini"
 
         '-------------------------------<FileStream　=> StreamWriter を生成 >--------------------------------
         Dim fs As System.IO.FileStream
@@ -929,7 +929,7 @@ Public Class Frm_EvtSet
         ' ライセンス項目参照用　入力状態
         InputLicenseStatus = False
         ' Any box with text makes the key count as entered.
-        If (txb_Pitem1.Text & txb_Pitem2.Text & txb_Pitem3.Text & txb_Pitem4.Text & txb_Pitem5.Text & txb_Pitem5.Text &
+        If (txb_Pitem1.Text & txb_Pitem2.Text & txb_Pitem3.Text & txb_Pitem4.Text & txb_Pitem5.Text & txb_Pitem6.Text &
             txb_Litem1.Text & txb_Litem2.Text & txb_Litem3.Text & txb_Litem4.Text & txb_Litem5.Text & txb_Litem6.Text) <> "" Then
             InputLicenseStatus = True
         End If

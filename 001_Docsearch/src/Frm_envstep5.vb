@@ -269,7 +269,7 @@ Public Class Frm_envstep5
 
     Public Sub Put_SystemCtl()
         Dim SystemCtlfile As String = System.Environment.GetFolderPath(SpecialFolder.ApplicationData) +
-         "\Fenvibex\docsearch\ini\" + "Systemctl.ini"
+         "\Fenvibex\docsearch\ini\" + "SystemCtl.ini"
         Dim Systemctl As New List(Of String)
 
         Systemctl.Add("[DocSearchCtl_Input]")

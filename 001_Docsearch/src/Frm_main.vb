@@ -402,7 +402,7 @@ Public Class Frm_main
     Public Sub Get_SystemCommon()
         ErrMsg1.Text = ""
         Try
-            If Not (File.Exists(SysComPath + "\Systemcommon.ini")) Then
+            If Not (File.Exists(SysComPath + "\SystemCommon.ini")) Then
                 ErrMsg1.Text = "「環境設定」ボタンから動作環境の設定を行ってください"
                 Exit Sub
             End If

@@ -9,7 +9,7 @@ Namespace Global.StfSystemcommon
 
         Public Sub Common(ByVal SysComPath As String)
             Dim lines As New List(Of String)
-            Call New StackMasterlist.StackMasterlist().StackDBlist(SysComPath & "\Systemcommon.ini", lines)
+            Call New StackMasterlist.StackMasterlist().StackDBlist(SysComPath & "\SystemCommon.ini", lines)
             For Each line As String In lines
                 Dim pos As Integer = line.IndexOf("=")
                 If pos < 0 Then Continue For

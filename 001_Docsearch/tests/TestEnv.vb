@@ -31,6 +31,7 @@ Public Module TestEnv
 
     ''' <summary>A fresh HOME and registry; nothing of the program's settings yet.</summary>
     Public Function NewHome() As String
+        Docsearch.ModalEnable.Register()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
@@ -77,7 +78,7 @@ Public Module TestEnv
     Public Sub AnswerMessages(Optional answer As DialogResult = DialogResult.OK)
         MsgAnswer = answer
         If Ticker Is Nothing Then
-            Ticker = New Timer With {.Interval = 50}
+            Ticker = New Timer With {.Interval = 250}
             Ticker.Start()
         End If
     End Sub
@@ -104,15 +105,21 @@ Public Module TestEnv
         Return If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
     End Function
 
-    ''' <summary>Lets the message loop run until cond holds or the time runs out.</summary>
+    ''' <summary>Runs a message loop (as the program's own loop runs) until cond holds or the time runs out.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 10000) As Boolean
+        Dim ctx As New ApplicationContext()
         Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do Until cond()
-            If sw.ElapsedMilliseconds > ms Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return True
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               If cond() OrElse sw.ElapsedMilliseconds > ms Then
+                                   t.Stop()
+                                   ctx.ExitThread()
+                               End If
+                           End Sub
+        t.Start()
+        Application.Run(ctx)
+        t.Dispose()
+        Return cond()
     End Function
 
     ''' <summary>Calls a form's private member by name (handlers and routines).</summary>

@@ -1,0 +1,24 @@
+Public Class SharedClassTests
+    <Fact>
+    Public Sub ListsRoundTripInShiftJisAndAMissingFileLeavesTheListAsItIs()
+        NewHome()
+        Dim file = Dir("文書の種類.csv")
+        Call New PutMasterlist.PutMasterlist().PutDBlist(file, New List(Of String) From {"請求書", "見積書,㈱テスト"})
+        Assert.Equal(SJis.GetBytes("請求書" & Environment.NewLine & "見積書,㈱テスト" & Environment.NewLine), IO.File.ReadAllBytes(file))
+        Dim list As New List(Of String) From {"既存"}
+        Dim master As New StackMasterlist.StackMasterlist()
+        master.StackDBlist(file, list)
+        master.StackDBlist(Dir("none.csv"), list)
+        Assert.Equal({"既存", "請求書", "見積書,㈱テスト"}, list)
+    End Sub
+
+    <Fact>
+    Public Sub CommonReadsTheFoldersWithoutQuotes()
+        NewInstalledHome()
+        Dim common As New StfSystemcommon.getcommon()
+        common.Common(IniFolder)
+        Assert.Equal(IniFolder, common.sysini)
+        Assert.Equal(Dir("env"), common.sysenv)
+        Assert.Equal(Dir("log"), common.syslog)
+    End Sub
+End Class
