@@ -43,8 +43,12 @@ Public Class DocSearchTests
         Return String.Join(" ", f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(13).Value).Split("\"c).Last()))
     End Function
 
+    Private Function RowOf(f As Frm_DocSearch, name As String) As Integer
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(13).Value).EndsWith(name)).Index
+    End Function
+
     Private Sub Pick(f As Frm_DocSearch, name As String)
-        Dim i = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(13).Value).EndsWith(name)).Index
+        Dim i = RowOf(f, name)
         f.DataGridView1.CurrentCell = f.DataGridView1(0, i)
         CallPrivate(f, "DataGridView1_CellContentClick", f.DataGridView1, New DataGridViewCellEventArgs(0, i))
     End Sub
@@ -115,7 +119,7 @@ Public Class DocSearchTests
     Public Sub DoubleClickOpensTheDocument()
         Dim f = OpenSearch()
         Search(f)
-        Dim i = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(13).Value).EndsWith("請求B.sh")).Index
+        Dim i = RowOf(f, "請求B.sh")
         f.DataGridView1.CurrentCell = f.DataGridView1(0, i)
         CallPrivate(f, "DataGridView1_CellDoubleClick", f.DataGridView1, New DataGridViewCellEventArgs(0, i))
         Assert.True(WaitFor(Function() File.Exists(Dir("open.log"))))
