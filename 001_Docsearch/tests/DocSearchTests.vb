@@ -13,8 +13,6 @@ Public Class DocSearchTests
 
     Private Function OpenSearch() As Frm_DocSearch
         NewInstalledHome()
-        ' StfSystemcommon reads Systemcommon.ini; under Mono the name's case counts
-        File.Copy(IniFolder & "\SystemCommon.ini", IniFolder & "\Systemcommon.ini")
         File.WriteAllLines(Dir("env") & "/文書の種類.csv", {"請求書", "見積書"}, SJis)
         For Each k In {"請求書", "見積書"}
             Directory.CreateDirectory(Dir("env") & "/" & k)
