@@ -106,11 +106,10 @@ Partial Public Class Frm_DocReg
         'ディレクトリ(フォルダ)の一覧を取得し、文字列の配列を返す
         dirary = System.IO.Directory.GetDirectories(dir)
 
-        ' This expects StorageRootPath without a trailing backslash: D:\Store with D:\Store\A01
-        ' gives A01. Replace removes every occurrence of the prefix, not only the leading one.
+        ' Only the last part of each listed path is kept: D:\Store\A01 gives A01.
         For Each f As String In dirary
             '取得したディレクトリ名に親フォルダ名があれば、それを取り除く
-            dirName = f.Replace(dir & "\", "")
+            dirName = Path.GetFileName(f)
             cbx_StorageName.Items.Add(dirName)
         Next
 

@@ -31,10 +31,9 @@ Partial Public Class Frm_DocReg
             Dim foldertbl() As String = System.IO.Directory.GetDirectories(StoragePath)
 
             For Each foldername As String In foldertbl
-                ' GetDirectories returns full paths that start with StoragePath, so removing
-                ' StoragePath plus a backslash leaves only the subfolder name. For example, with
-                ' root "D:\Docs" and storage "Area1", "D:\Docs\Area1\Archive2" becomes "Archive2".
-                cbx_SyokoName.Items.Add(foldername.Replace(StoragePath & "\", ""))
+                ' GetDirectories returns full paths; only the last part, the subfolder name, is
+                ' listed. For example, "D:\Docs\Area1\Archive2" becomes "Archive2".
+                cbx_SyokoName.Items.Add(Path.GetFileName(foldername))
             Next
             ' An empty list means the storage area has no archive folders. The message is shown
             ' and focus stays where it is.
@@ -66,7 +65,7 @@ Partial Public Class Frm_DocReg
         Dim foldertbl() As String = System.IO.Directory.GetDirectories(SyokoFolderPath)
 
         For Each foldername As String In foldertbl
-            cbx_CabinetName.Items.Add(foldername.Replace(SyokoFolderPath & "\", ""))
+            cbx_CabinetName.Items.Add(Path.GetFileName(foldername))
         Next
         ' No cabinet folders under this archive: show the message and leave focus unchanged.
         If cbx_CabinetName.Items.Count = 0 Then
@@ -96,7 +95,7 @@ Partial Public Class Frm_DocReg
             Dim foldertbl() As String = System.IO.Directory.GetDirectories(CabinetFolderPath)
 
             For Each foldername As String In foldertbl
-                cbx_FolderName.Items.Add(foldername.Replace(CabinetFolderPath & "\", ""))
+                cbx_FolderName.Items.Add(Path.GetFileName(foldername))
             Next
             ' No folders under this cabinet: show the message and leave focus unchanged.
             If cbx_FolderName.Items.Count = 0 Then

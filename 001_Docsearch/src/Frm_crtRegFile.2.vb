@@ -70,6 +70,7 @@ Partial Public Class Frm_crtRegFile
 
         Try
             Me.DBFolderPath = ctlini.DBFolderPath  'DOCフォルダのパスを取得
+            Me.StorageRootPath = ctlini.StorageRootPath
             'レジストリデータのパスを設定
             Me.LB_DBFname.Text = Me.DBFolderPath & "\DocRegDB.txt"
 
@@ -117,12 +118,12 @@ Partial Public Class Frm_crtRegFile
         Me.btn_Rtn_m.Visible = False
     End Sub
 
-    Private Sub btn_Clear_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub btn_Clear_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_Clear.MouseMove
         Me.btn_Clear.Visible = False
         Me.btn_Clear_m.Visible = True
     End Sub
 
-    Private Sub btn_Clear_m_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btn_Clear_m_MouseLeave(sender As Object, e As EventArgs) Handles btn_Clear_m.MouseLeave
         Me.btn_Clear.Visible = True
         Me.btn_Clear_m.Visible = False
     End Sub

@@ -94,92 +94,92 @@ Partial Public Class Frm_crtRegFile
     End Sub
 
 
-    Private Sub dtp_KeyItem1_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem1_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem1.DropDown
         ' The date text box is hidden while the calendar is open. Save_KeyItem reads it only while
         ' it is visible.
         txb_Item1S.Visible = False
     End Sub
 
 
-    Private Sub dtp_KeyItem1_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem1_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem1.CloseUp
         txb_Item1S.Visible = True
         Dim Kikann = dtp_KeyItem1.Value
         ' Only the date part is kept, so the text box never shows a time of day.
         txb_Item1S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem2_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem2_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem2.DropDown
         txb_Item2S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem2_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem2_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem2.CloseUp
         txb_Item2S.Visible = True
         Dim Kikann = dtp_KeyItem2.Value
         txb_Item2S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem3_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem3_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem3.DropDown
         txb_Item3S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem3_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem3_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem3.CloseUp
         txb_Item3S.Visible = True
         Dim Kikann = dtp_KeyItem3.Value
         txb_Item3S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem4_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem4_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem4.DropDown
         txb_Item4S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem4_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem4_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem4.CloseUp
         txb_Item4S.Visible = True
         Dim Kikann = dtp_KeyItem4.Value
         txb_Item4S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem5_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem5_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem5.DropDown
         txb_Item5S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem5_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem5_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem5.CloseUp
         txb_Item5S.Visible = True
         Dim Kikann = dtp_KeyItem5.Value
         txb_Item5S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem6_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem6_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem6.DropDown
         txb_Item6S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem6_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem6_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem6.CloseUp
         txb_Item6S.Visible = True
         Dim Kikann = dtp_KeyItem6.Value
         txb_Item6S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem7_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem7_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem7.DropDown
         txb_Item7S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem7_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem7_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem7.CloseUp
         txb_Item7S.Visible = True
         Dim Kikann = dtp_KeyItem7.Value
         txb_Item7S.Text = Kikann.Date
     End Sub
 
-    Private Sub dtp_KeyItem8_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem8_DropDown(sender As Object, e As EventArgs) Handles dtp_KeyItem8.DropDown
         txb_Item8S.Visible = False
 
     End Sub
 
-    Private Sub dtp_KeyItem8_CloseUp(sender As Object, e As EventArgs)
+    Private Sub dtp_KeyItem8_CloseUp(sender As Object, e As EventArgs) Handles dtp_KeyItem8.CloseUp
         txb_Item8S.Visible = True
         Dim Kikann = dtp_KeyItem8.Value
         txb_Item8S.Text = Kikann.Date
@@ -414,7 +414,7 @@ Partial Public Class Frm_crtRegFile
                                & DataGridView1(6, DGVRcount).Value & "," & DataGridView1(7, DGVRcount).Value & "," _
                                         & DataGridView1(8, DGVRcount).Value & "," & DataGridView1(9, DGVRcount).Value)
         Next
-        PutMasterlist.PutDBlist(SaveFileDialog1.FileName, DocRegFilelist)
+        PutMasterlist.PutDBlist(txb_RegSaveFile.Text, DocRegFilelist)
         Infomsg1.Text = "検索結果をファイルに出力しました"
         ' Registration is enabled only in file-registration mode, and only after the keyword file
         ' has been written.
@@ -549,7 +549,7 @@ Partial Public Class Frm_crtRegFile
 
     End Sub
 
-    Private Sub btn_Clear_m_Click(sender As Object, e As EventArgs)
+    Private Sub btn_Clear_m_Click(sender As Object, e As EventArgs) Handles btn_Clear_m.Click
         field_Clear()
     End Sub
 

@@ -74,14 +74,11 @@ Partial Public Class Frm_crtRegFile
             ' Field 13 is the document path, the last of the 14 comma-separated fields that
             ' Put_DocRegSingle writes. A database row with fewer than 14 fields throws here.
             DBfilePath = arrRegFiletext(13)
-            ' Only rows whose first field is "file" are compared. The path match is an exact,
-            ' case-sensitive string comparison.
-            If arrRegFiletext(0) = "file" Then  'fileのみ検索　その他の項目は検索しない
-                If DBfilePath = DgvfilePath Then
-                    ' RegStatus is always set before returning, so callers need not initialise it.
-                    RegStatus = True
-                    Exit Sub
-                End If
+            ' The path match is an exact, case-sensitive string comparison of the relative paths.
+            If DBfilePath = RegPath(DgvfilePath) Then
+                ' RegStatus is always set before returning, so callers need not initialise it.
+                RegStatus = True
+                Exit Sub
             End If
         Next
         RegStatus = False
@@ -159,7 +156,7 @@ Partial Public Class Frm_crtRegFile
 
     End Sub
     Public Sub Put_DocRegSingle()
-        Dim nowdate As String = CStr(Now())
+        Dim nowdate As String = Now.ToString("yyyy-MMdd-HHmmss")
         Dim userID As String = UserName
         Dim DocName As String = Path.GetFileNameWithoutExtension(lb_RegDocFilePath.Text)
         Dim DocExtension As String = Path.GetExtension(lb_RegDocFilePath.Text)
@@ -168,7 +165,7 @@ Partial Public Class Frm_crtRegFile
         DocExtension = DocExtension.Substring(1, DocExtension.Length - 1)
         Dim Putdata As String = nowdate + "," + cbx_DocKind.Text + "," + DocName + "," + DocExtension + "," + userID + "," _
                             + KeyItem1 + "," + KeyItem2 + "," + KeyItem3 + "," + KeyItem4 + "," + KeyItem5 + "," _
-                            + KeyItem6 + "," + KeyItem7 + "," + KeyItem8 + "," + lb_RegDocFilePath.Text
+                            + KeyItem6 + "," + KeyItem7 + "," + KeyItem8 + "," + RegPath(lb_RegDocFilePath.Text)
         ' The whole list, including the rows loaded during validation, is passed back to
         ' PutDBlist.
         DataBaselist.Add(Putdata)
@@ -186,9 +183,8 @@ Partial Public Class Frm_crtRegFile
         ProgressBar1.Minimum = 0
         ProgressBar1.Maximum = DataGridView1.RowCount
         '一覧中にファイルがすべて存在することを確認　一つでもなければ登録処理中止
-        For i As Integer = 0 To DocRegFilelist.Count - 1 Step 1
-            Dim arrDocRegFilelist = DocRegFilelist(i).Split(",")
-            If File.Exists(arrDocRegFilelist(9)) = False Then
+        For i As Integer = 0 To DataGridView1.RowCount - 1 Step 1
+            If File.Exists(DataGridView1(9, i).Value) = False Then
                 Errmsg1.Text = "登録用ファイルが指定されたパスに存在しません"
                 DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.PeachPuff
             End If
@@ -202,14 +198,13 @@ Partial Public Class Frm_crtRegFile
             userID = UserName
             ' The rows written come from the grid cells, not from DocRegFilelist.
             For i As Integer = 0 To DataGridView1.RowCount - 1 Step 1
-                ' The time is taken again for each row, so rows can get different timestamps. It
-                ' is written in the current culture's date format.
-                nowdate = CStr(Now())
+                ' The time is taken again for each row, so rows can get different timestamps.
+                nowdate = Now.ToString("yyyy-MMdd-HHmmss")
                 arrFiletitle = Path.GetFileNameWithoutExtension(DataGridView1(9, i).Value)
                 arrFileextension = Path.GetExtension(DataGridView1(9, i).Value)
                 arrFileextension = arrFileextension.Substring(1, arrFileextension.Length - 1)
                 '20230131キー項目、備考追加に伴う変更を反映
-                Putdata = nowdate & "," & DataGridView1(0, i).Value & "," & arrFiletitle & "," & arrFileextension & "," & userID & "," & DataGridView1(1, i).Value & "," & DataGridView1(2, i).Value & "," & DataGridView1(3, i).Value & "," & DataGridView1(4, i).Value & "," & DataGridView1(5, i).Value & "," & DataGridView1(6, i).Value & "," & DataGridView1(7, i).Value & "," & DataGridView1(8, i).Value & "," & DataGridView1(9, i).Value
+                Putdata = nowdate & "," & DataGridView1(0, i).Value & "," & arrFiletitle & "," & arrFileextension & "," & userID & "," & DataGridView1(1, i).Value & "," & DataGridView1(2, i).Value & "," & DataGridView1(3, i).Value & "," & DataGridView1(4, i).Value & "," & DataGridView1(5, i).Value & "," & DataGridView1(6, i).Value & "," & DataGridView1(7, i).Value & "," & DataGridView1(8, i).Value & "," & RegPath(DataGridView1(9, i).Value)
                 DataBaselist.Add(Putdata)
                 ' The value only reaches RowCount - 1, one short of Maximum.
                 ProgressBar1.Value = i
@@ -254,7 +249,7 @@ Partial Public Class Frm_crtRegFile
     ''' On Enter, valid date text is rewritten in the current culture's date format. Text that CDate
     ''' cannot read is left unchanged with no message, because of the empty Catch.
     ''' </summary>
-    Private Sub txb_Item1S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item1S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item1S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -268,7 +263,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item2S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item2S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item2S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -282,7 +277,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item3S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item3S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item3S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -296,7 +291,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item4S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item4S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item4S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -310,7 +305,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item5S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item5S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item5S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -324,7 +319,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item6S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item6S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item6S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -338,7 +333,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item7S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item7S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item7S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
@@ -352,7 +347,7 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    Private Sub txb_Item8S_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txb_Item8S_KeyDown(sender As Object, e As KeyEventArgs) Handles txb_Item8S.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.Enter

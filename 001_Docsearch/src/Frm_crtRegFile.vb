@@ -111,6 +111,7 @@ Partial Public Class Frm_crtRegFile
     Private System_Env_Folder As String
     Private System_Log_Folder As String
     Private DBFolderPath As String
+    Private StorageRootPath As String
     ''' <summary>
     ''' The KeyItem, KeyDsp, KeyName, KeyType and KeyWidth fields come in eight numbered sets, one
     ''' per key item control set.
