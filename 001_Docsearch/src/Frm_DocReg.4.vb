@@ -282,8 +282,9 @@ Partial Public Class Frm_DocReg
             UserName = System.Environment.UserName
 
             ' Leaves a path relative to the storage root, e.g. root R and R\A\B\X.pdf give
-            ' A\B\X.pdf. Replace removes every match, not only the leading one.
-            registfilename = registfilename.Replace(StorageRootPath & "\", "")
+            ' A\B\X.pdf. Replace removes every match, not only the leading one. "/" (Mono's
+            ' listed and SameNameReplace's paths) is taken as "\" first.
+            registfilename = registfilename.Replace("/", "\").Replace(StorageRootPath.Replace("/", "\") & "\", "")
 
             Try
                 Dim regtxt As String = ""
