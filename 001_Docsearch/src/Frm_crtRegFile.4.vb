@@ -124,6 +124,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         '20230131メモリスト追加に伴う変更
+        Call Clear_SaveArea()       '非表示のキー項目は空白
         Call Save_KeyItem()
         '20230131
         '文字チェックはカレントの処理と共用して持たせることにする

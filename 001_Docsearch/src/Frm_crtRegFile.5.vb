@@ -21,14 +21,14 @@ Partial Public Class Frm_crtRegFile
                 Continuflag = "NG"
                 Exit Sub
             End If
-            Call Set_KeyItem(TmpList(0), KeyItem1, KeyDsp1, KeyName1, KeyType1, KeyWidth1, lb_KeyItem1, cbx_KeyItem1, txb_KeyItem1, dtp_KeyItem1, txb_Item1S)
-            Call Set_KeyItem(TmpList(1), KeyItem2, KeyDsp2, KeyName2, KeyType2, KeyWidth2, lb_KeyItem2, cbx_KeyItem2, txb_KeyItem2, dtp_KeyItem2, txb_Item2S)
-            Call Set_KeyItem(TmpList(2), KeyItem3, KeyDsp3, KeyName3, KeyType3, KeyWidth3, lb_KeyItem3, cbx_KeyItem3, txb_KeyItem3, dtp_KeyItem3, txb_Item3S)
-            Call Set_KeyItem(TmpList(3), KeyItem4, KeyDsp4, KeyName4, KeyType4, KeyWidth4, lb_KeyItem4, cbx_KeyItem4, txb_KeyItem4, dtp_KeyItem4, txb_Item4S)
-            Call Set_KeyItem(TmpList(4), KeyItem5, KeyDsp5, KeyName5, KeyType5, KeyWidth5, lb_KeyItem5, cbx_KeyItem5, txb_KeyItem5, dtp_KeyItem5, txb_Item5S)
-            Call Set_KeyItem(TmpList(5), KeyItem6, KeyDsp6, KeyName6, KeyType6, KeyWidth6, lb_KeyItem6, cbx_KeyItem6, txb_KeyItem6, dtp_KeyItem6, txb_Item6S)
-            Call Set_KeyItem(TmpList(6), KeyItem7, KeyDsp7, KeyName7, KeyType7, KeyWidth7, lb_KeyItem7, cbx_KeyItem7, txb_KeyItem7, dtp_KeyItem7, txb_Item7S)
-            Call Set_KeyItem(TmpList(7), KeyItem8, KeyDsp8, KeyName8, KeyType8, KeyWidth8, lb_KeyItem8, Cbx_KeyItem8, txb_KeyItem8, dtp_KeyItem8, txb_Item8S)
+            Call Set_KeyItem(TmpList(0), KeyDsp1, KeyName1, KeyType1, KeyWidth1, lb_KeyItem1, cbx_KeyItem1, txb_KeyItem1, dtp_KeyItem1, txb_Item1S)
+            Call Set_KeyItem(TmpList(1), KeyDsp2, KeyName2, KeyType2, KeyWidth2, lb_KeyItem2, cbx_KeyItem2, txb_KeyItem2, dtp_KeyItem2, txb_Item2S)
+            Call Set_KeyItem(TmpList(2), KeyDsp3, KeyName3, KeyType3, KeyWidth3, lb_KeyItem3, cbx_KeyItem3, txb_KeyItem3, dtp_KeyItem3, txb_Item3S)
+            Call Set_KeyItem(TmpList(3), KeyDsp4, KeyName4, KeyType4, KeyWidth4, lb_KeyItem4, cbx_KeyItem4, txb_KeyItem4, dtp_KeyItem4, txb_Item4S)
+            Call Set_KeyItem(TmpList(4), KeyDsp5, KeyName5, KeyType5, KeyWidth5, lb_KeyItem5, cbx_KeyItem5, txb_KeyItem5, dtp_KeyItem5, txb_Item5S)
+            Call Set_KeyItem(TmpList(5), KeyDsp6, KeyName6, KeyType6, KeyWidth6, lb_KeyItem6, cbx_KeyItem6, txb_KeyItem6, dtp_KeyItem6, txb_Item6S)
+            Call Set_KeyItem(TmpList(6), KeyDsp7, KeyName7, KeyType7, KeyWidth7, lb_KeyItem7, cbx_KeyItem7, txb_KeyItem7, dtp_KeyItem7, txb_Item7S)
+            Call Set_KeyItem(TmpList(7), KeyDsp8, KeyName8, KeyType8, KeyWidth8, lb_KeyItem8, Cbx_KeyItem8, txb_KeyItem8, dtp_KeyItem8, txb_Item8S)
             'コンボボックス項目のタイプがリストであれば内容をコンボボックスに格納
             Call Stack_cbxItem()
         Catch ex As Exception
@@ -40,11 +40,10 @@ Partial Public Class Frm_crtRegFile
         End Try
     End Sub
 
-    '項目定義の1行（項目名,表示フラグ,キー項目名,タイプ,長さ）をキー項目1件の表示に反映する
-    Sub Set_KeyItem(ByVal defline As String, ByRef KeyItem As String, ByRef KeyDsp As Char, ByRef KeyName As String,
+    '項目定義の1行（項目名,表示フラグ,キー項目名,タイプ,長さ）をキー項目1件の表示に反映する（KeyItemはキー値の格納用）
+    Sub Set_KeyItem(ByVal defline As String, ByRef KeyDsp As Char, ByRef KeyName As String,
                     ByRef KeyType As String, ByRef KeyWidth As String, lb As TextBox, cbx As ComboBox, txb As TextBox, dtp As DateTimePicker, txbS As TextBox)
         Dim Tmpary() As String = defline.Split(",")
-        KeyItem = Tmpary(0)
         KeyDsp = CChar(Tmpary(1))
         KeyName = Tmpary(2)
         KeyType = Tmpary(3)

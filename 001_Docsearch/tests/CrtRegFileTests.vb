@@ -1,0 +1,80 @@
+Imports Docsearch.My
+
+Public Class CrtRegFileTests
+    ''' <summary>The kind of DocRegTests, the documents a.txt and b.txt in the storage folder F1, the screen
+    ''' open on that folder in the given mode with the kind chosen.</summary>
+    Private Shared Function OpenCrtRegFile(bulk As Boolean) As Docsearch.Frm_crtRegFile
+        DocRegTests.BuildKind()
+        File.WriteAllText(Dir("root/S1/書庫1/C1/F1/a.txt"), "a")
+        File.WriteAllText(Dir("root/S1/書庫1/C1/F1/b.txt"), "b")
+        Dim f = MyProject.Forms.Frm_crtRegFile
+        f.Show()
+        f.rbt_FileReg.Checked = bulk
+        f.rbt_DocReg.Checked = Not bulk
+        f.FolderBrowserDialog1.SelectedPath = Dir("root/S1/書庫1/C1/F1")
+        WhenDialogShown()
+        CallPrivate(f, "btn_RegDocFolder_Click")
+        f.cbx_DocKind.SelectedItem = "見積書"
+        Return f
+    End Function
+
+    Private Shared Sub Pick(f As Docsearch.Frm_crtRegFile, name As String)
+        f.lbx_RegFileName.ClearSelected()
+        f.lbx_RegFileName.SelectedItem = name
+        f.cbx_KeyItem1.Text = "B社"
+        f.txb_KeyItem2.Text = "件名" & name
+        f.txb_Item3S.Text = "2024/06/01"
+    End Sub
+
+    Private Shared Function DB() As String()
+        Return File.ReadAllLines(Dir("db/DocRegDB.txt"), SJis)
+    End Function
+
+    <Fact>
+    Public Sub RegistersOneDocumentInPlaceOnlyOnce()
+        Dim f = OpenCrtRegFile(False)
+        f.dtp_KeyItem3.Value = New Date(2024, 6, 1)
+        CallPrivate(f.dtp_KeyItem3, "OnCloseUp", EventArgs.Empty)
+        Assert.Equal(New Date(2024, 6, 1), CDate(f.txb_Item3S.Text))
+        Pick(f, "a.txt")
+        CallPrivate(f, "btn_DocReg_m_Click")
+        Assert.Equal("検索用データベースに追加しました", f.Infomsg1.Text)
+        CallPrivate(f, "btn_DocReg_m_Click")
+        Assert.Equal("既に登録済の文書です", f.Errmsg1.Text)
+        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,txt,[^,]*,B社,件名a.txt,2024/06/01,,,,,,S1\\書庫1\\C1\\F1\\a\.txt$", DB().Single())
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RegistersListFileRowsAndAddedRowsInBulk()
+        Dim f = OpenCrtRegFile(True)
+        File.WriteAllLines(Dir("list.csv"), {"見積書,A社,件名,,,,,,," & Dir("root/S1/書庫1/C1/F1/a.txt")}, SJis)
+        f.SaveFileDialog1.FileName = Dir("list.csv")
+        WhenDialogShown()
+        CallPrivate(f, "btn_RegSaveFile_Click")
+        Pick(f, "b.txt")
+        CallPrivate(f, "btn_fileAppend_Click")
+        f.txb_RegSaveFile.Text = Dir("list2.csv")
+        CallPrivate(f, "btn_PutRegSaveFile_m_Click")
+        Assert.Equal(2, File.ReadAllLines(Dir("list2.csv"), SJis).Length)
+        Assert.Single(File.ReadAllLines(Dir("list.csv"), SJis))
+        CallPrivate(f, "btn_DocReg_m_Click")
+        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,txt,[^,]*,A社,件名,,,,,,,S1\\書庫1\\C1\\F1\\a\.txt$", DB()(0))
+        Assert.EndsWith(",B社,件名b.txt,2024/06/01,,,,,,S1\書庫1\C1\F1\b.txt", DB()(1))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RegistersAddedRowsInBulkWithoutAListFile()
+        Dim f = OpenCrtRegFile(True)
+        Pick(f, "a.txt")
+        CallPrivate(f, "btn_fileAppend_Click")
+        Pick(f, "b.txt")
+        CallPrivate(f, "btn_fileAppend_Click")
+        f.DataGridView1.CurrentCell = f.DataGridView1(0, 1)
+        CallPrivate(f, "btn_fileDelete_Click")
+        CallPrivate(f, "btn_DocReg_m_Click")
+        Assert.EndsWith(",S1\書庫1\C1\F1\a.txt", DB().Single())
+        f.Dispose()
+    End Sub
+End Class
