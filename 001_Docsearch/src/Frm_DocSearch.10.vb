@@ -69,10 +69,10 @@ Partial Public Class Frm_DocSearch
 
 
         Try
-            ' Only the part of column 0 before the first space is kept. Both it and
+            ' Only the yyyy-MMdd part of column 0 is kept. Both it and
             ' txb_DocRegDateS.Text go through date conversion, so equal dates written in different
             ' text forms still compare equal. Text that is not a date ends in the Catch below.
-            Dim dt As DateTime = DataGridView1.Item(0, SRowno).Value.Split(" ")(0)
+            Dim dt As DateTime = DateTime.ParseExact(DataGridView1.Item(0, SRowno).Value.Substring(0, 9), "yyyy-MMdd", Nothing)
             If dt <> txb_DocRegDateS.Text Then
                 ErrMsg1.Text = "文書登録日は変更できません　変更前：" & dt
                 Exit Sub

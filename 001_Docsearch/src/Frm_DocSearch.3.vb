@@ -74,6 +74,12 @@ Partial Public Class Frm_DocSearch
         btn_Search_m.Visible = False
         btn_Search_e.Visible = False
 
+        '文書登録画面から渡されたキーワードで検索する
+        If RecivedText IsNot Nothing AndAlso RecivedText.Text <> "" Then
+            Show_SearchKeyWord(RecivedText.Text)
+            btn_Search_m_Click(sender, e)
+        End If
+
     End Sub
 
     Public Sub Show_SearchKeyWord(ByVal RecivedKeyWord As Object)

@@ -160,7 +160,7 @@ Partial Public Class Frm_DocSearch
         Dim directories() As String = IO.Directory.GetDirectories(rootPath)
         For Each dirPath As String In directories
             '項目に追加
-            cbx_StorageName.Items.Add(dirPath.Replace((rootPath & "\"), ""))
+            cbx_StorageName.Items.Add(IO.Path.GetFileName(dirPath))
         Next
         ' With no subfolders, the message is shown and focus does not move. The lower combos are
         ' already empty from the clears at the top.
@@ -511,7 +511,7 @@ Partial Public Class Frm_DocSearch
             Dim directories() As String = IO.Directory.GetDirectories(selectpath)
             For Each dirPath As String In directories
                 '項目に追加
-                cbx_SyokoName.Items.Add(dirPath.Replace((selectpath & "\"), ""))
+                cbx_SyokoName.Items.Add(IO.Path.GetFileName(dirPath))
             Next
             If Me.cbx_SyokoName.Items.Count = 0 Then
                 Me.ErrMsg1.Text = "書庫フォルダが存在しません "
@@ -538,7 +538,7 @@ Partial Public Class Frm_DocSearch
         Dim directories() As String = IO.Directory.GetDirectories(selectpath)
         For Each dirPath As String In directories
             '項目に追加
-            cbx_CabinetName.Items.Add(dirPath.Replace((selectpath & "\"), ""))
+            cbx_CabinetName.Items.Add(IO.Path.GetFileName(dirPath))
         Next
         If Me.cbx_CabinetName.Items.Count = 0 Then
             Me.ErrMsg1.Text = "キャビネットフォルダが存在しません "
@@ -553,13 +553,13 @@ Partial Public Class Frm_DocSearch
         cbx_FolderName.Items.Clear()
         clearfield()
         If Me.cbx_CabinetName.Text <> "" Then
-            ' Four levels below StorageRootPath. Folder names are stripped of this prefix in the
+            ' Four levels below StorageRootPath. Folder names are listed by their last part, in the
             ' same way as the storage list.
             selectpath = StorageRootPath & "\" & cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "\" & cbx_CabinetName.Text
             Dim directories() As String = IO.Directory.GetDirectories(selectpath)
             For Each dirPath As String In directories
                 '項目に追加
-                cbx_FolderName.Items.Add(dirPath.Replace((selectpath & "\"), ""))
+                cbx_FolderName.Items.Add(IO.Path.GetFileName(dirPath))
             Next
             If Me.cbx_FolderName.Items.Count = 0 Then
                 Me.ErrMsg1.Text = "フォルダが存在しません "

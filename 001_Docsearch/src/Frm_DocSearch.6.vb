@@ -632,13 +632,12 @@ Partial Public Class Frm_DocSearch
 
                 itemkey = Selectedlist(i).Split(",")
                 '時までカットしたいので
-                tatajihenkann = itemkey(0).Split(" ")
+                tatajihenkann = itemkey(0).Split("-")
 
                 '分、秒をカットしたい
-                sTargetDate = CDate(tatajihenkann(0))
-                ' Both bounds are inclusive. Here the record date is the text before the first
-                ' space of field 0. An unparseable bound drops every record, as in the start-only
-                ' branch.
+                sTargetDate = CDate(tatajihenkann(0) & "/" & tatajihenkann(1).Substring(0, 2) & "/" & tatajihenkann(1).Substring(2, 2))
+                ' Both bounds are inclusive. The record date is read from field 0 as in the
+                ' start-only branch. An unparseable bound drops every record, as there.
                 Try
                     '基準日<= 登録日 <= 終了日
                     If Date.Compare(sTargetDate, Date.Parse(txb_DocRegDateS.Text)) >= 0 And Date.Compare(sTargetDate, Date.Parse(txb_DocRegDateE.Text)) <= 0 Then
@@ -663,10 +662,10 @@ Partial Public Class Frm_DocSearch
 
                 itemkey = Selectedlist(i).Split(",")
                 '時までカットしたいので
-                tatajihenkann = itemkey(0).Split(" ")
+                tatajihenkann = itemkey(0).Split("-")
 
                 '分、秒をカットしたい
-                sTargetDate = CDate(tatajihenkann(0))
+                sTargetDate = CDate(tatajihenkann(0) & "/" & tatajihenkann(1).Substring(0, 2) & "/" & tatajihenkann(1).Substring(2, 2))
                 ' With only an end date, 1900/01/01 serves as the lower bound, so earlier records
                 ' are excluded.
                 Try

@@ -12,8 +12,8 @@ Partial Public Class Frm_DocSearch
          & KeyItem1S & KeyItem2S & KeyItem3S & KeyItem4S & KeyItem5S & KeyItem6S & KeyItem7S & KeyItem8S _
          & KeyItem1E & KeyItem2E & KeyItem3E & KeyItem4E & KeyItem5E & KeyItem6E & KeyItem7E & KeyItem8E <> "" Then
             Try
-                ' The same WorkList is replaced with a new list for each condition that applies,
-                ' and only its final contents are copied back into Selectedlist at the end.
+                ' Every condition that applies adds its matches to the same WorkList, and the union
+                ' is copied back into Selectedlist at the end.
                 Dim WorkList As List(Of String) '作業用のリストを定義
                 Dim Record As String    '台帳から読み込んだレコードの文字列を一時的に格納する
                 Dim SelectRecord() As String  '台帳のレコードをバラして項目単位に格納する
@@ -26,7 +26,6 @@ Partial Public Class Frm_DocSearch
                     ' With a start value and no end value, the field must equal the start value
                     ' exactly; it is not treated as an open-ended range.
                     If KeyItem1S <> "" And KeyItem1E = "" Then  'Item1Sに指定がありItem1Eに指定がない場合はItem1Sを基準にSelectする
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             ' The record is split on every comma, so a field value that contains a
@@ -36,15 +35,10 @@ Partial Public Class Frm_DocSearch
                                 WorkList.Add(Record)
                             End If
                         Next
-                        ' Only this branch writes the filtered result back into Selectedlist
-                        ' during the key checks; every other branch leaves its result in WorkList
-                        ' alone.
-                        Selectedlist = WorkList     'Selectした結果に書き換え
                     End If
                     ' If only the end value (KeyItem1E) is filled, neither this branch nor the one
                     ' above runs, so the end-only condition is ignored.
                     If KeyItem1S <> "" And KeyItem1E <> "" Then  'Item1S及びItem1Eの両方に指定がある場合は範囲の指定があった物として選択する
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -62,7 +56,6 @@ Partial Public Class Frm_DocSearch
                     ' For a non-date key, Contains is a case-sensitive substring test. For
                     ' example, "ab" matches a field of "xaby" but not "xABy".
                     If KeyItem1 <> "" Then  '日付以外の場合は１項目の指定しかない。その場合は指定されたItemの値が含まれるものを選択する
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -76,7 +69,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType2 = "D" Then
                     If KeyItem2S <> "" And KeyItem2E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -86,7 +78,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem2S <> "" And KeyItem2E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -97,7 +88,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem2 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -111,7 +101,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType3 = "D" Then
                     If KeyItem3S <> "" And KeyItem3E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -121,7 +110,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem3S <> "" And KeyItem3E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -132,7 +120,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem3 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -145,7 +132,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType4 = "D" Then
                     If KeyItem4S <> "" And KeyItem4E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -155,7 +141,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem4S <> "" And KeyItem4E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -166,7 +151,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem4 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -179,7 +163,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType5 = "D" Then
                     If KeyItem5S <> "" And KeyItem5E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -189,7 +172,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem5S <> "" And KeyItem5E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -200,7 +182,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem5 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -213,7 +194,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType6 = "D" Then
                     If KeyItem6S <> "" And KeyItem6E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -223,7 +203,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem6S <> "" And KeyItem6E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -234,7 +213,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem6 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -247,7 +225,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType7 = "D" Then
                     If KeyItem7S <> "" And KeyItem7E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -257,7 +234,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem7S <> "" And KeyItem7E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -268,7 +244,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem7 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -281,7 +256,6 @@ Partial Public Class Frm_DocSearch
 
                 If KeyType8 = "D" Then
                     If KeyItem8S <> "" And KeyItem8E = "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -291,7 +265,6 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     If KeyItem8S <> "" And KeyItem8E <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -302,7 +275,6 @@ Partial Public Class Frm_DocSearch
                     End If
                 Else
                     If KeyItem8 <> "" Then
-                        WorkList = New List(Of String)
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
                             SelectRecord = Record.Split(",")
@@ -312,20 +284,18 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                 End If
-                ' Only adjacent duplicates are removed, because each record is compared with the
-                ' one just copied. Identical records that are separated by a different record both
-                ' stay. If no condition applied to any key, WorkList is still the empty list from
-                ' the start, so Selectedlist becomes empty and the grid reports no matches.
+                ' A record that matched several keys is copied once. If no condition applied to
+                ' any key, WorkList is still the empty list from the start, so Selectedlist becomes
+                ' empty and the grid reports no matches.
                 Selectedlist = New List(Of String)      'WorkListを書き戻す前にSelectedlistをクリア
                 Dim lastsearchrecord As String = ""     '最近の検索レコードを一時保管する
                 'WorkListを１件ずつSelectedlistへ書き戻す処理
                 For Ix = 0 To WorkList.Count - 1
-                    If lastsearchrecord <> WorkList.Item(Ix) Then
+                    If Not Selectedlist.Contains(WorkList.Item(Ix)) Then
                         Selectedlist.Add(WorkList.Item(Ix))
                         lastsearchrecord = WorkList.Item(Ix)
                     End If
                 Next
-                Show_DataGridview()
             Catch ex As Exception
                 MessageBox.Show("OR条件の検索処理でエラーが発生しました。" & vbCrLf _
                                 & "エラー内容：" & ex.Message & vbCrLf _
@@ -451,6 +421,21 @@ Partial Public Class Frm_DocSearch
             '---終了日の表示のクリア
             clear_EndDate()
 
+            '格納場所を先に表示する（コンボの変更処理が明細項目をクリアするため）
+            ' Column 13 holds the stored path, which is split into the four location names below.
+            Dim tmpRegpath As String = DataGridView1.Item(13, Row).Value
+            ' These start as "" so that any name the call leaves unset clears its combo box
+            ' instead of keeping the previous record's value.
+            Dim Wcbx_StorageName As String = ""
+            Dim Wcbx_SyokoName As String = ""
+            Dim Wcbx_CabinetName As String = ""
+            Dim Wcbx_FolderName As String = ""
+            Get_SyokoCabiFolder(tmpRegpath, Wcbx_StorageName, Wcbx_SyokoName, Wcbx_CabinetName, Wcbx_FolderName)
+            cbx_StorageName.Text = Wcbx_StorageName
+            cbx_SyokoName.Text = Wcbx_SyokoName
+            cbx_CabinetName.Text = Wcbx_CabinetName
+            cbx_FolderName.Text = Wcbx_FolderName
+
             lb_TimeStamp.Text = DataGridView1.Item(0, Row).Value
             cbx_DocKind.Text = DataGridView1.Item(1, Row).Value
             txb_DocName.Text = Path.GetFileNameWithoutExtension(DataGridView1.Item(13, Row).Value)
@@ -465,19 +450,6 @@ Partial Public Class Frm_DocSearch
             ' Characters 0-1 and 2-3 of the second part are separated by slashes. For example, a
             ' column 0 value of "X-0412-Y" is shown as "X/04/12".
             txb_DocRegDateS.Text = ary(0) & "/" & ary(1).Substring(0, 2) & "/" & ary(1).Substring(2, 2) '和暦年をスラッシュで区切って表示
-            ' Column 13 holds the stored path, which is split into the four location names below.
-            Dim tmpRegpath As String = DataGridView1.Item(13, Row).Value
-            ' These start as "" so that any name the call leaves unset clears its combo box
-            ' instead of keeping the previous record's value.
-            Dim Wcbx_StorageName As String = ""
-            Dim Wcbx_SyokoName As String = ""
-            Dim Wcbx_CabinetName As String = ""
-            Dim Wcbx_FolderName As String = ""
-            Get_SyokoCabiFolder(tmpRegpath, Wcbx_StorageName, Wcbx_SyokoName, Wcbx_CabinetName, Wcbx_FolderName)
-            cbx_StorageName.Text = Wcbx_StorageName
-            cbx_SyokoName.Text = Wcbx_SyokoName
-            cbx_CabinetName.Text = Wcbx_CabinetName
-            cbx_FolderName.Text = Wcbx_FolderName
 
         Catch ex As Exception
             MessageBox.Show("明細行の表示処理でエラーが発生しました。" & vbCrLf _

@@ -7,10 +7,6 @@ Partial Class Frm_crtRegFile
     Sub Show_KeyEdit()
     End Sub
 End Class
-Partial Class Frm_DocSearch
-    Sub InitializeComponent()
-    End Sub
-End Class
 Class Frm_envstep2
     Inherits Form
 End Class
