@@ -1,8 +1,4 @@
 ' 作業中の仮置き（各 issue で置き換える）
-Partial Class Frm_DocSearch
-    Sub InitializeComponent()
-    End Sub
-End Class
 Class Frm_envstep2
     Inherits Form
 End Class
