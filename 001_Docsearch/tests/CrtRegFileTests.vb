@@ -1,11 +1,12 @@
 Imports Docsearch.My
 
 Public Class CrtRegFileTests
-    ''' <summary>The kind of DocRegTests, the documents a.txt and b.txt in the storage folder F1, the screen
-    ''' open on that folder in the given mode with the kind chosen.</summary>
+    ''' <summary>The kind of DocRegTests, the documents a.sh (a script noting its start) and b.txt in the
+    ''' storage folder F1, the screen open on that folder in the given mode with the kind chosen.</summary>
     Private Shared Function OpenCrtRegFile(bulk As Boolean) As Docsearch.Frm_crtRegFile
         DocRegTests.BuildKind()
-        File.WriteAllText(Dir("root/S1/書庫1/C1/F1/a.txt"), "a")
+        File.WriteAllText(Dir("root/S1/書庫1/C1/F1/a.sh"), "#!/bin/sh" & vbLf & "echo ""$0"" >> " & Dir("opened.log") & vbLf)
+        Process.Start("chmod", "+x " & Dir("root/S1/書庫1/C1/F1/a.sh")).WaitForExit()
         File.WriteAllText(Dir("root/S1/書庫1/C1/F1/b.txt"), "b")
         Dim f = MyProject.Forms.Frm_crtRegFile
         f.Show()
@@ -36,19 +37,19 @@ Public Class CrtRegFileTests
         f.dtp_KeyItem3.Value = New Date(2024, 6, 1)
         CallPrivate(f.dtp_KeyItem3, "OnCloseUp", EventArgs.Empty)
         Assert.Equal(New Date(2024, 6, 1), CDate(f.txb_Item3S.Text))
-        Pick(f, "a.txt")
+        Pick(f, "a.sh")
         CallPrivate(f, "btn_DocReg_m_Click")
         Assert.Equal("検索用データベースに追加しました", f.Infomsg1.Text)
         CallPrivate(f, "btn_DocReg_m_Click")
         Assert.Equal("既に登録済の文書です", f.Errmsg1.Text)
-        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,txt,[^,]*,B社,件名a.txt,2024/06/01,,,,,,S1\\書庫1\\C1\\F1\\a\.txt$", DB().Single())
+        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,sh,[^,]*,B社,件名a.sh,2024/06/01,,,,,,S1\\書庫1\\C1\\F1\\a\.sh$", DB().Single())
         f.Dispose()
     End Sub
 
     <Fact>
     Public Sub RegistersListFileRowsAndAddedRowsInBulk()
         Dim f = OpenCrtRegFile(True)
-        File.WriteAllLines(Dir("list.csv"), {"見積書,A社,件名,,,,,,," & Dir("root/S1/書庫1/C1/F1/a.txt")}, SJis)
+        File.WriteAllLines(Dir("list.csv"), {"見積書,A社,件名,,,,,,," & Dir("root/S1/書庫1/C1/F1/a.sh")}, SJis)
         f.SaveFileDialog1.FileName = Dir("list.csv")
         WhenDialogShown()
         CallPrivate(f, "btn_RegSaveFile_Click")
@@ -59,7 +60,7 @@ Public Class CrtRegFileTests
         Assert.Equal(2, File.ReadAllLines(Dir("list2.csv"), SJis).Length)
         Assert.Single(File.ReadAllLines(Dir("list.csv"), SJis))
         CallPrivate(f, "btn_DocReg_m_Click")
-        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,txt,[^,]*,A社,件名,,,,,,,S1\\書庫1\\C1\\F1\\a\.txt$", DB()(0))
+        Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,a,sh,[^,]*,A社,件名,,,,,,,S1\\書庫1\\C1\\F1\\a\.sh$", DB()(0))
         Assert.EndsWith(",B社,件名b.txt,2024/06/01,,,,,,S1\書庫1\C1\F1\b.txt", DB()(1))
         f.Dispose()
     End Sub
@@ -67,14 +68,41 @@ Public Class CrtRegFileTests
     <Fact>
     Public Sub RegistersAddedRowsInBulkWithoutAListFile()
         Dim f = OpenCrtRegFile(True)
-        Pick(f, "a.txt")
+        Pick(f, "a.sh")
         CallPrivate(f, "btn_fileAppend_Click")
         Pick(f, "b.txt")
         CallPrivate(f, "btn_fileAppend_Click")
         f.DataGridView1.CurrentCell = f.DataGridView1(0, 1)
         CallPrivate(f, "btn_fileDelete_Click")
         CallPrivate(f, "btn_DocReg_m_Click")
-        Assert.EndsWith(",S1\書庫1\C1\F1\a.txt", DB().Single())
+        Assert.EndsWith(",S1\書庫1\C1\F1\a.sh", DB().Single())
         f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RegisteredDocumentIsFoundAndOpenedFromTheSearch()
+        Dim f = OpenCrtRegFile(False)
+        Pick(f, "a.sh")
+        CallPrivate(f, "btn_DocReg_m_Click")
+        f.Dispose()
+        Dim found As Object = Nothing, err As Exception = Nothing
+        WhenShown(Of Docsearch.Frm_DocSearch)(Sub(s)
+                                                  Try
+                                                      s.cbx_StorageName.SelectedItem = "S1"
+                                                      s.cbx_DocKind.SelectedItem = "見積書"
+                                                      s.cbx_KeyItem1.Text = "B社"
+                                                      CallPrivate(s, "btn_Search_m_Click")
+                                                      found = s.DataGridView1(13, 0).Value
+                                                      s.DataGridView1.CurrentCell = s.DataGridView1(0, 0)
+                                                      CallPrivate(s, "btn_BindOpen_m_Click")
+                                                  Catch ex As Exception
+                                                      err = ex
+                                                  End Try
+                                                  s.Close()
+                                              End Sub)
+        MyProject.Forms.Frm_DocSearch.ShowDialog()
+        If err IsNot Nothing Then Throw err
+        Assert.Equal("S1\書庫1\C1\F1\a.sh", found)
+        Assert.True(WaitFor(Function() File.Exists(Dir("opened.log"))))
     End Sub
 End Class
