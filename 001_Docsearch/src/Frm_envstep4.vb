@@ -53,7 +53,7 @@ Public Class Frm_envstep4
         End Try
     End Sub
     Private Sub frm_envstep4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If System.IO.File.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\ini") Then
+        If System.IO.Directory.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\ini") Then
             Dim Result = MessageBox.Show("④動作環境セットアップを中断します" & vbCrLf & "動作環境の設定を中断しますか？" & vbCrLf & vbCrLf & "「はい」を応答すると、これまでの設定は保存されません。" & vbCrLf & "「いいえ」を応答した場合は、終了せずに動作環境の設定を続行します。", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
             If Result = DialogResult.Yes Then
                 Me.Dispose()

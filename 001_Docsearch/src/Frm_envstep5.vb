@@ -73,7 +73,7 @@ Public Class Frm_envstep5
     End Sub
 
     Private Sub frm_envstep5_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If System.IO.File.Exists(System.Environment.GetFolderPath(SpecialFolder.ApplicationData) + "\Fenvibex\docsearch\ini") = True Then
+        If System.IO.Directory.Exists(System.Environment.GetFolderPath(SpecialFolder.ApplicationData) + "\Fenvibex\docsearch\ini") = True Then
 
             Dim r As DialogResult = MessageBox.Show("⑤動作環境セットアップを中断します" + vbCrLf + "動作環境の設定を中断しますか？" + vbCrLf + vbCrLf +
                           "「はい」を応答すると、これまでの設定は保存されません。" + vbCrLf +

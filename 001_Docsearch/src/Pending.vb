@@ -11,9 +11,3 @@ Partial Class Frm_DocSearch
     Sub InitializeComponent()
     End Sub
 End Class
-Class Frm_envstep2
-    Inherits Form
-End Class
-Class Frm_envstep3
-    Inherits Form
-End Class

@@ -1,0 +1,128 @@
+'動作環境の設定　ステップ２：操作履歴格納フォルダ
+Public Class Frm_envstep2
+    Public GetTempctlini As New tempSystemctl.GetTempSystemCtlin
+    Public PutMasterlist As New PutMasterlist.PutMasterlist
+    Private CtlMode As String
+    Private System_Env_Folder As String
+    Private System_Log_Folder As String
+    Private StorageRootPath As String
+    Private DBFolderPath As String
+    Private ScanFolderPath As String
+    Private ScanPop As String
+    Private TempSystemctlfile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\ini\TempSystemctl.ini"
+    Private DefaltLogPath As String = "C:\Fenvibex\Docsearch\Log"
+    Private TempSystemctllist As List(Of String)
+
+
+    Private Sub frm_envstep2_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ErrMsg1.Text = ""
+        txb_logfolder.Text = DefaltLogPath
+
+        If System.IO.File.Exists(TempSystemctlfile) Then
+            Get_TempSystemCtl_ini()
+        End If
+    End Sub
+    Public Sub Get_TempSystemCtl_ini()
+        GetTempctlini.SystemCtl(TempSystemctlfile)
+        Try
+            CtlMode = GetTempctlini.CtlMode
+            System_Env_Folder = GetTempctlini.SystemEnvFolder
+            System_Env_Folder = System_Env_Folder.Replace("""", "")
+            System_Log_Folder = GetTempctlini.SystemLogFolder
+            System_Log_Folder = System_Log_Folder.Replace("""", "")
+            If System_Log_Folder <> "" Then
+                txb_logfolder.Text = System_Log_Folder
+            End If
+            StorageRootPath = GetTempctlini.StorageRootPath
+            StorageRootPath = StorageRootPath.Replace("""", "")
+            DBFolderPath = GetTempctlini.DBFolderPath
+            DBFolderPath = DBFolderPath.Replace("""", "")
+            ScanFolderPath = GetTempctlini.ScanFolderPath
+            ScanFolderPath = ScanFolderPath.Replace("""", "")
+            ScanPop = GetTempctlini.ScanPop
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub frm_envstep2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If System.IO.Directory.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\ini") Then
+            Dim Result = MessageBox.Show("②動作環境セットアップを中断します" & vbCrLf & "動作環境の設定を中断しますか？" & vbCrLf & vbCrLf & "「はい」を応答すると、これまでの設定は保存されません。" & vbCrLf & "「いいえ」を応答した場合は、終了せずに動作環境の設定を続行します。", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
+            If Result = DialogResult.Yes Then
+                Me.Dispose()
+                System.Windows.Forms.Application.Exit()
+            End If
+            If Result = DialogResult.No Then
+                e.Cancel = True
+                Exit Sub
+            End If
+        End If
+    End Sub
+    Private Sub btn_logfolder_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_logfolder.MouseMove
+        Me.btn_logfolder.BackColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(117, Byte), Integer), CType(CType(170, Byte), Integer))
+    End Sub
+    Private Sub btn_logfolder_MouseLeave(sender As Object, e As EventArgs) Handles btn_logfolder.MouseLeave
+        Me.btn_logfolder.BackColor = System.Drawing.Color.FromArgb(CType(CType(147, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(203, Byte), Integer))
+    End Sub
+    Private Sub btn_logfolder_Click(sender As Object, e As EventArgs) Handles btn_logfolder.Click
+        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.SelectedPath <> "" Then
+            txb_logfolder.Text = FolderBrowserDialog1.SelectedPath
+        End If
+    End Sub
+    Private Sub btn_Next_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_Next.MouseMove
+        Me.btn_Next.BackColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(117, Byte), Integer), CType(CType(170, Byte), Integer))
+    End Sub
+    Private Sub btn_Next_MouseLeave(sender As Object, e As EventArgs) Handles btn_Next.MouseLeave
+        Me.btn_Next.BackColor = System.Drawing.Color.FromArgb(CType(CType(147, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(203, Byte), Integer))
+    End Sub
+    Private Sub btn_Next_Click(sender As Object, e As EventArgs) Handles btn_Next.Click
+        ErrMsg1.Text = ""
+        If txb_logfolder.Text = "" Then
+            ErrMsg1.Text = "操作履歴格納フォルダが指定されていません"
+            Exit Sub
+        End If
+
+        Try
+            'フォルダはステップ５の保存時に作成する
+            '***************システム制御ファイルへの書き込み***************
+            System_Log_Folder = txb_logfolder.Text
+            Put_TempSystemCtl()
+            '******************************************************************
+            Me.Dispose()
+            Frm_envstep3.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+    Public Sub Put_TempSystemCtl()
+        ErrMsg1.Text = ""
+        TempSystemctllist = New List(Of String)
+        If CtlMode <> "" Then
+            TempSystemctllist.Add("CtlMode=" & CtlMode)
+        End If
+        TempSystemctllist.Add("SystemEnvFolder=" & """" & System_Env_Folder & """")
+        If System_Log_Folder <> "" Then
+            TempSystemctllist.Add("SystemLogFolder=" & """" & System_Log_Folder & """")
+        End If
+        If StorageRootPath <> "" Then
+            TempSystemctllist.Add("StorageRootPath=" & """" & StorageRootPath & """")
+        End If
+        If DBFolderPath <> "" Then
+            TempSystemctllist.Add("DBFolderPath=" & """" & DBFolderPath & """")
+        End If
+        If ScanFolderPath <> "" Then
+            TempSystemctllist.Add("ScanFolderPath=" & """" & ScanFolderPath & """")
+        End If
+        If ScanPop <> "" Then
+            TempSystemctllist.Add("ScanPop=" & ScanPop)
+        End If
+        PutMasterlist.PutDBlist(TempSystemctlfile, TempSystemctllist)
+
+    End Sub
+
+    Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
+        Me.Dispose()
+        Frm_envstep1.ShowDialog()
+    End Sub
+
+End Class
