@@ -116,6 +116,7 @@ Public Class Frm_envstep1
             ' This form is disposed before the next step opens modally, so it does not stay behind
             ' the next step.
             Me.Dispose()
+            Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
             Frm_envstep2.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -88,6 +88,7 @@ Public Class Frm_envstep2
             Put_TempSystemCtl()
             '******************************************************************
             Me.Dispose()
+            Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
             Frm_envstep3.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -122,6 +123,7 @@ Public Class Frm_envstep2
 
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
         Me.Dispose()
+        Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
         Frm_envstep1.ShowDialog()
     End Sub
 

@@ -108,6 +108,7 @@ Public Class Frm_envstep4
             Put_TempSystemCtl()
             '******************************************************************
             Me.Dispose()
+            Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
             Frm_envstep5.ShowDialog()
         Catch ex As Exception
 
@@ -145,6 +146,7 @@ Public Class Frm_envstep4
 
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
         Me.Dispose()
+        Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
         Frm_envstep3.ShowDialog()
     End Sub
 

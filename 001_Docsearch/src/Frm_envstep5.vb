@@ -73,7 +73,7 @@ Public Class Frm_envstep5
     End Sub
 
     Private Sub frm_envstep5_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If System.IO.Directory.Exists(System.Environment.GetFolderPath(SpecialFolder.ApplicationData) + "\Fenvibex\docsearch\ini") = True Then
+        If SaveFlag = False AndAlso System.IO.Directory.Exists(System.Environment.GetFolderPath(SpecialFolder.ApplicationData) + "\Fenvibex\docsearch\ini") = True Then
 
             Dim r As DialogResult = MessageBox.Show("⑤動作環境セットアップを中断します" + vbCrLf + "動作環境の設定を中断しますか？" + vbCrLf + vbCrLf +
                           "「はい」を応答すると、これまでの設定は保存されません。" + vbCrLf +
@@ -158,6 +158,7 @@ Public Class Frm_envstep5
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
         ' The current form is disposed before step 4 is shown modally.
         Me.Dispose()
+        Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
         Frm_envstep4.ShowDialog()
     End Sub
 
