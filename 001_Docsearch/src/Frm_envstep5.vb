@@ -256,7 +256,7 @@ Public Class Frm_envstep5
 
     Public Sub Put_syscommon()
         Dim SystemCommonfile As String = System.Environment.GetFolderPath(SpecialFolder.ApplicationData) +
-         "\Fenvibex\docsearch\ini\" + "SystemCommon.ini"
+         "\Fenvibex\docsearch\ini\" + "Systemcommon.ini"
         Dim syscommon As New List(Of String)
 
         syscommon.Add("[RkSystemCommon_Input]")
@@ -270,7 +270,7 @@ Public Class Frm_envstep5
 
     Public Sub Put_SystemCtl()
         Dim SystemCtlfile As String = System.Environment.GetFolderPath(SpecialFolder.ApplicationData) +
-         "\Fenvibex\docsearch\ini\" + "Systemctl.ini"
+         "\Fenvibex\docsearch\ini\" + "SystemCtl.ini"
         Dim Systemctl As New List(Of String)
 
         Systemctl.Add("[DocSearchCtl_Input]")
