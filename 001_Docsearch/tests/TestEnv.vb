@@ -16,6 +16,7 @@ Public Module TestEnv
     Public MsgAnswer As DialogResult = DialogResult.OK
     Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private WithEvents Ticker As Timer
+    Private ReadOnly Seen As New HashSet(Of Form)
 
     Public ReadOnly Property AppData As String
         Get
@@ -35,6 +36,12 @@ Public Module TestEnv
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        ' Default instances made under an earlier HOME keep its paths: drop them all.
+        Dim forms = Docsearch.My.MyProject.Forms
+        For Each fld In forms.GetType().GetFields().Where(Function(x) GetType(Form).IsAssignableFrom(x.FieldType))
+            If fld.GetValue(forms) IsNot Nothing Then CType(fld.GetValue(forms), Form).Dispose()
+            fld.SetValue(forms, Nothing)
+        Next
         Home = Path.Combine(Path.GetTempPath(), "dstest_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Home)
         Environment.SetEnvironmentVariable("HOME", Home)
@@ -44,7 +51,8 @@ Public Module TestEnv
         Handlers.Clear()
         If Ticker IsNot Nothing Then Ticker.Dispose()
         Ticker = Nothing
-        MsgAnswer = DialogResult.OK
+        ' A message box no test expects is answered OK, so a failure never hangs the run.
+        AnswerMessages()
         Return Home
     End Function
 
@@ -93,6 +101,8 @@ Public Module TestEnv
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse f.IsDisposed Then Continue For
+            ' Acts one tick after a form is first seen, as a person would, once it has settled.
+            If Seen.Add(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(MessageText(f))
                 f.DialogResult = MsgAnswer
