@@ -10,6 +10,8 @@ Namespace Global.StfSystemcommon
         Public Sub Common(ByVal SysComPath As String)
             Dim lines As New List(Of String)
             Call New StackMasterlist.StackMasterlist().StackDBlist(SysComPath & "\Systemcommon.ini", lines)
+            '環境設定（Frm_envstep5・Frm_EvtSet）は SystemCommon.ini の綴りで書く（大文字小文字を区別する環境向け）
+            If lines.Count = 0 Then Call New StackMasterlist.StackMasterlist().StackDBlist(SysComPath & "\SystemCommon.ini", lines)
             For Each line As String In lines
                 Dim pos As Integer = line.IndexOf("=")
                 If pos < 0 Then Continue For
