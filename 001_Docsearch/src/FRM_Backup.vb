@@ -629,6 +629,8 @@ Public Class Frm_Backup
     Private Sub CBX_BukDrives_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CBX_BukDrives.SelectedIndexChanged
         ' This is one of the strings from GetLogicalDrives, such as "E:\".
         Select_BukDrives = CBX_BukDrives.SelectedItem
+        'Linux のマウント先（"/media/usb" など）は末尾に区切り文字がないため付ける
+        If Not Select_BukDrives.EndsWith(Path.DirectorySeparatorChar) Then Select_BukDrives &= Path.DirectorySeparatorChar
         ' The execute image is hidden until a drive is picked. It turns into btn_exec_m on hover,
         ' and only btn_exec_m handles the click.
         btn_exec.Visible = True

@@ -8,10 +8,11 @@ Public Class BackupTests
         File.WriteAllText(Dir("root/2024/a.pdf"), "A")
         File.WriteAllText(Dir("db/DocRegDB.txt"), "1,a.pdf")
         Directory.CreateDirectory(Dir("usb"))
-        Dim drive = Dir("usb") & "/"
-        Dim top = drive & "DocSearchBackup" & Today.Day.ToString("00")
+        ' Linux のドライブ（マウント先）は末尾に "/" がない
+        Dim drive = Dir("usb")
+        Dim top = drive & "/DocSearchBackup" & Today.Day.ToString("00")
 
-        ' バックアップ: 一時フォルダをドライブとして選び、実行
+        ' バックアップ: 一時フォルダをドライブとして選び、実行（退避先はそのドライブの中）
         Dim bukrst = MyProject.Forms.Frm_BukRst
         WhenShown(Of Frm_Backup)(Sub(f)
                                      f.CBX_BukDrives.Items.Add(drive)
