@@ -750,6 +750,8 @@ Public Class Frm_Backup
                                ) Handles btn_Rtn_m.Click
         '終了押し下げ
 
+        'Dispose だけでは Mono で呼出し元の画面が無効のまま残るため、先に閉じる
+        Me.Close()
         Me.Dispose()
 
     End Sub

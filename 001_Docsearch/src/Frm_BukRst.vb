@@ -490,6 +490,8 @@ Public Class Frm_BukRst
 
     Private Sub btn_Rtn_m_Click(sender As Object, e As EventArgs) Handles btn_Rtn_m.Click
         ' Closes and disposes the form, so this instance cannot be shown again afterwards.
+        'Dispose だけでは Mono で呼出し元の画面が無効のまま残るため、先に閉じる
+        MyBase.Close()
         MyBase.Dispose()
     End Sub
 

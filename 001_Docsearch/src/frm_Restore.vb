@@ -871,6 +871,8 @@ Public Class Frm_Restore
     ''' Disposing closes the screen; no restore state is saved.
     ''' </summary>
     Private Sub btn_Rtn_m_Click(sender As Object, e As EventArgs) Handles btn_Rtn_m.Click
+        'Dispose だけでは Mono で呼出し元の画面が無効のまま残るため、先に閉じる
+        Call Me.Close()
         Call Me.Dispose()
     End Sub
 

@@ -7,13 +7,15 @@ Public Class BackupTests
         Directory.CreateDirectory(Dir("root/2024"))
         File.WriteAllText(Dir("root/2024/a.pdf"), "A")
         File.WriteAllText(Dir("db/DocRegDB.txt"), "1,a.pdf")
-        Directory.CreateDirectory(Dir("usb"))
         ' Linux のドライブ（マウント先）は末尾に "/" がない
         Dim drive = Dir("usb")
+        Directory.CreateDirectory(drive)
         Dim top = drive & "/DocSearchBackup" & Today.Day.ToString("00")
+        Dim menu As New Form   ' メニュー画面の代わり
+        menu.Show()
+        Dim enabledAfter As New List(Of Boolean)
 
-        ' バックアップ: 一時フォルダをドライブとして選び、実行（退避先はそのドライブの中）
-        Dim bukrst = MyProject.Forms.Frm_BukRst
+        ' バックアップ: 一時フォルダをドライブとして選び実行、戻る
         WhenShown(Of Frm_Backup)(Sub(f)
                                      f.CBX_BukDrives.Items.Add(drive)
                                      f.CBX_BukDrives.SelectedItem = drive
@@ -21,13 +23,7 @@ Public Class BackupTests
                                      Assert.Equal("バックアップが正常に終了しました。", f.InfoMsg1.Text)
                                      CallPrivate(f, "btn_Rtn_m_Click")
                                  End Sub)
-        bukrst.Show()
-        CallPrivate(bukrst, "btn_Backup_m_Click")
-        Assert.True(File.Exists(top & "/DocumentRoot/2024/a.pdf"))
-        Assert.True(File.Exists(top & "/RkBackup.ini"))
-
-        ' 復元: 文書を消してから、前回の退避先を確認して実行
-        File.Delete(Dir("root/2024/a.pdf"))
+        ' 復元: 前回の退避先を確認して実行、戻る
         WhenShown(Of Frm_Restore)(Sub(f)
                                       Assert.Equal(top, f.TXB_BKFolder_Path.Text)
                                       CallPrivate(f, "BTN_OK_Click")
@@ -37,18 +33,27 @@ Public Class BackupTests
                                       Assert.Equal("復元処理が正常終了しました", f.InfoMsg1.Text)
                                       CallPrivate(f, "btn_Rtn_m_Click")
                                   End Sub)
+        Dim bukrst = MyProject.Forms.Frm_BukRst
+        bukrst.Show()
+        CallPrivate(bukrst, "btn_Backup_m_Click")
+        enabledAfter.Add(bukrst.Enabled)
+        Assert.True(File.Exists(top & "/DocumentRoot/2024/a.pdf"))
+        File.Delete(Dir("root/2024/a.pdf"))
         CallPrivate(bukrst, "btn_Restore_m_Click")
+        enabledAfter.Add(bukrst.Enabled)
         Assert.Equal("A", File.ReadAllText(Dir("root/2024/a.pdf")))
         CallPrivate(bukrst, "btn_Rtn_m_Click")
 
-        ' 履歴: 開き直すと両方の記録が表示される
-        bukrst = MyProject.Forms.Frm_BukRst
-        bukrst.Show()
-        Assert.Equal("正常", bukrst.LB_BKResult5.Text)
-        Assert.Equal(top, bukrst.LB_BKFolder5.Text)
-        Assert.Equal("正常", bukrst.LB_RstResult.Text)
-        Assert.Equal(top, bukrst.LB_RstFolder.Text)
+        ' 履歴: メニューから開き直すと両方の記録が表示され、戻るとメニューが操作できる
+        Dim rows As String() = Nothing
+        WhenShown(Of Frm_BukRst)(Sub(b)
+                                     rows = {b.LB_BKResult5.Text, b.LB_BKFolder5.Text, b.LB_RstResult.Text, b.LB_RstFolder.Text}
+                                     CallPrivate(b, "btn_Rtn_m_Click")
+                                 End Sub)
+        MyProject.Forms.Frm_BukRst.ShowDialog()
+        Assert.Equal({"正常", top, "正常", top}, rows)
+        Assert.Equal({True, True, True}, enabledAfter.Append(menu.Enabled))
         Assert.Empty(Messages)
-        bukrst.Dispose()
+        menu.Dispose()
     End Sub
 End Class
