@@ -193,7 +193,7 @@ Public Class Frm_EvtSet
         sw.WriteLine(msg)
         msg = "LicenseInfo="
         sw.WriteLine(msg)
-        msg = "SystemDataFolder=""" & System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\data"""
+        msg = "SysteminiFolder=""" & SysComPath & """"
         sw.WriteLine(msg)
         msg = "SystemEnvFolder=""" & System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearch\env"""
         sw.WriteLine(msg)
@@ -812,8 +812,8 @@ Public Class Frm_EvtSet
     End Sub
 
     Public Sub Put_SystemCommon()
-        ' Windows file names ignore case, so this overwrites the Systemcommon.ini checked at load.
-        Dim OutputFile As String = SysComPath & "\SystemCommon.ini"
+        ' Load と Frm_main が確認する名前で保存する（Mono では大文字小文字が区別される）
+        Dim OutputFile As String = SysComPath & "\Systemcommon.ini"
 
         Dim msg As String = ""
         '-------------------------------<FileStream　=> StreamWriter を生成 >--------------------------------
@@ -875,6 +875,12 @@ Public Class Frm_EvtSet
         ' chk_NewVersion_CheckedChanged is not used here.
         If chk_NewVersion.Checked = True Then
             msg = "CheckNewVersion=1"
+        End If
+        sw.WriteLine(msg)
+
+        msg = "ScanPop=0"
+        If chk_ScanPop.Checked = True Then
+            msg = "ScanPop=1"
         End If
         sw.WriteLine(msg)
 
@@ -1097,7 +1103,7 @@ PDerror:
             Dim subDirectories As String() =
                 System.IO.Directory.GetDirectories(RootPath)
             For i = 0 To subDirectories.Length - 1
-                cbx_StorageName.Items.Add(subDirectories(i).Replace(RootPath & "\", ""))    '20200818
+                cbx_StorageName.Items.Add(System.IO.Path.GetFileName(subDirectories(i)))    '20200818
             Next i
 
             If cbx_StorageName.Items.Count = 0 Then     ' 20200903
@@ -1145,7 +1151,7 @@ PDerror:
             Dim subDirectories As String() = System.IO.Directory.GetDirectories(ParentName)    '配下のディレクトリ取得
 
             For Each ChildName As String In subDirectories
-                cbx_SyokoName.Items.Add(ChildName.Replace(ParentName & "\", ""))
+                cbx_SyokoName.Items.Add(System.IO.Path.GetFileName(ChildName))
             Next
             If cbx_SyokoName.Items.Count = 0 Then
                 lb_RegPathErr.Text = "書庫が存在しません "
@@ -1186,7 +1192,7 @@ PDerror:
             Dim subDirectories As String() = System.IO.Directory.GetDirectories(ParentName) '配下のディレクトリ取得
 
             For Each ChildName As String In subDirectories
-                cbx_CabinetName.Items.Add(ChildName.Replace(ParentName & "\", ""))
+                cbx_CabinetName.Items.Add(System.IO.Path.GetFileName(ChildName))
             Next
             If cbx_CabinetName.Items.Count = 0 Then
                 lb_RegPathErr.Text = "キャビネットが存在しません "
@@ -1223,7 +1229,7 @@ PDerror:
                     System.IO.Directory.GetDirectories(ParentName)   '配下のディレクトリ取得
 
             For Each ChildName As String In subDirectories
-                cbx_FolderName.Items.Add(ChildName.Replace(ParentName & "\", ""))
+                cbx_FolderName.Items.Add(System.IO.Path.GetFileName(ChildName))
             Next
             If cbx_FolderName.Items.Count = 0 Then
                 lb_RegPathErr.Text = "フォルダが存在しません "
