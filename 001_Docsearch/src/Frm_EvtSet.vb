@@ -522,6 +522,7 @@ Public Class Frm_EvtSet
 
     Private Sub btn_Rtn_m_Click(sender As Object, e As EventArgs) Handles btn_Rtn_m.Click
         ' Closes the form without saving, so unsaved path or key edits are lost.
+        Me.Close()      'Mono では Dispose だけだと呼び出し元の画面が無効のまま残る
         Me.Dispose()
     End Sub
 

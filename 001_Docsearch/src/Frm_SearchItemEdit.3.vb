@@ -57,6 +57,7 @@ Partial Public Class Frm_SearchItemEdit
             Exit Sub
         Else
             ' Yes closes the form by disposing it without saving anything; No keeps it open.
+            Me.Close()      'Mono では Dispose だけだと呼び出し元の画面が無効のまま残る
             Me.Dispose()
         End If
     End Sub
@@ -83,9 +84,9 @@ Partial Public Class Frm_SearchItemEdit
     End Sub
     'ENTERキーが押下されたとき、動作する
     Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-        ' Enter never reaches the base handler; returning False passes it on to the focused
-        ' control. Nothing is added or moved until a document kind is typed, so Enter in the item
-        ' fields does nothing while cbx_DocKind is empty.
+        ' Enter never reaches the base handler and is not passed on to the focused control
+        ' (Mono ではコンボボックスに渡すと文書の種類の選択が外れる). Nothing is added or moved until a
+        ' document kind is typed, so Enter in the item fields does nothing while cbx_DocKind is empty.
         Select Case keyData
             Case Keys.Enter
                 If cbx_DocKind.Text <> "" Then
@@ -97,7 +98,7 @@ Partial Public Class Frm_SearchItemEdit
                 Return MyBase.ProcessDialogKey(keyData)
 
         End Select
-        Return False
+        Return True
 
     End Function
     Public Sub Add_cbxItems()
@@ -319,14 +320,15 @@ Partial Public Class Frm_SearchItemEdit
             If e.KeyCode = Keys.Delete Then
                 ' Only the drop-down list changes here; 文書の種類.csv is not rewritten by this
                 ' handler.
-                cbx_DocKind.Items.Remove(cbx_DocKind.Text)
+                Dim DelKind As String = cbx_DocKind.Text    'Mono では選択中の項目を除くと Text も空になる
+                cbx_DocKind.Items.Remove(DelKind)
                 ' Without this test the path would be System_Env_Folder & "\" and the whole env
                 ' folder would be removed.
-                If cbx_DocKind.Text <> "" Then
+                If DelKind <> "" Then
                     ' Deletes the folder System_Env_Folder\<kind> along with every file and
                     ' subfolder in it. Any error is swallowed by the empty Catch, including a
                     ' folder that does not exist, and the list entry is already gone by then.
-                    Call System.IO.Directory.Delete(System_Env_Folder & "\" & cbx_DocKind.Text, True)
+                    Call System.IO.Directory.Delete(System_Env_Folder & "\" & DelKind, True)
                 End If
             End If
         Catch ex As Exception
