@@ -522,7 +522,6 @@ Public Class Frm_EvtSet
 
     Private Sub btn_Rtn_m_Click(sender As Object, e As EventArgs) Handles btn_Rtn_m.Click
         ' Closes the form without saving, so unsaved path or key edits are lost.
-        Me.Close()      'Mono では Dispose だけだと呼び出し元の画面が無効のまま残る
         Me.Dispose()
     End Sub
 
@@ -813,8 +812,7 @@ Public Class Frm_EvtSet
     End Sub
 
     Public Sub Put_SystemCommon()
-        ' Load と Frm_main が確認する名前で保存する（Mono では大文字小文字が区別される）
-        Dim OutputFile As String = SysComPath & "\Systemcommon.ini"
+        Dim OutputFile As String = SysComPath & "\SystemCommon.ini"
 
         Dim msg As String = ""
         '-------------------------------<FileStream　=> StreamWriter を生成 >--------------------------------

@@ -57,7 +57,6 @@ Partial Public Class Frm_SearchItemEdit
             Exit Sub
         Else
             ' Yes closes the form by disposing it without saving anything; No keeps it open.
-            Me.Close()      'Mono では Dispose だけだと呼び出し元の画面が無効のまま残る
             Me.Dispose()
         End If
     End Sub

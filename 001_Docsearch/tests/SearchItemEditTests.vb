@@ -12,12 +12,6 @@ Public Class SearchItemEditTests
         Next
     End Sub
 
-    ''' <summary>NewInstalledHome, the common ini under the name the program checks (Mono's File.Exists is case-sensitive).</summary>
-    Private Sub InstalledHome()
-        NewInstalledHome()
-        File.Move(IniFolder & "\SystemCommon.ini", IniFolder & "\Systemcommon.ini")
-    End Sub
-
     Private Sub AddKind(f As Frm_SearchItemEdit, kind As String)
         f.cbx_DocKind.Text = kind
         PressEnter(f, f.cbx_DocKind)
@@ -25,7 +19,7 @@ Public Class SearchItemEditTests
 
     <Fact>
     Public Sub KindSavedWithListTextAndDateItemsIsReadBackReopenedAndDeleted()
-        InstalledHome()
+        NewInstalledHome()
         Dim main = MyProject.Forms.Frm_main
         main.Show()
         Dim saved As String = Nothing
@@ -72,7 +66,7 @@ Public Class SearchItemEditTests
 
     <Fact>
     Public Sub SaveWithAShownItemWithoutNameIsRefused()
-        InstalledHome()
+        NewInstalledHome()
         Dim f = MyProject.Forms.Frm_SearchItemEdit
         f.Show()
         AddKind(f, "請求書")
