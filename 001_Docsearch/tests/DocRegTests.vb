@@ -82,10 +82,11 @@ Public Class DocRegTests
     Public Sub DatePickedReachesItsTextBox()
         Dim f = OpenDocReg()
         f.cbx_DocKind.SelectedItem = "見積書"
-        f.dtp_KeyItem3.Value = New Date(2024, 5, 1)
+        WaitFor(Function() False, 300)
+        ' As a user picks under Mono: the calendar drops down, then the value changes (no CloseUp).
         CallPrivate(f.dtp_KeyItem3, "OnDropDown", EventArgs.Empty)
         Assert.False(f.txb_Item3S.Visible)
-        CallPrivate(f.dtp_KeyItem3, "OnCloseUp", EventArgs.Empty)
+        f.dtp_KeyItem3.Value = New Date(2024, 5, 1)
         Assert.True(f.txb_Item3S.Visible)
         Assert.Equal(New Date(2024, 5, 1), CDate(f.txb_Item3S.Text))
         f.Dispose()

@@ -33,6 +33,7 @@ Public Module TestEnv
     ''' <summary>A fresh HOME and registry; nothing of the program's settings yet.</summary>
     Public Function NewHome() As String
         Docsearch.ModalEnable.Register()
+        Docsearch.MonoDatePicker.Register()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
