@@ -54,6 +54,16 @@ Public Class DocRegTests
         Assert.Equal(2, db.Length)
         Assert.Equal(2, File.ReadAllLines(Dir("log/RkOpelog.csv"), SJis).Count(Function(l) l.StartsWith("書類登録,")))
         Assert.True(f.btn_Docsearch.Enabled)
+        ' 確認 opens the search already searched for the new document
+        Dim found As New List(Of String)
+        WhenShown(Of Docsearch.Frm_DocSearch)(Sub(s)
+                                                  For r = 0 To s.DataGridView1.RowCount - 1
+                                                      found.Add(CStr(s.DataGridView1(13, r).Value))
+                                                  Next
+                                                  s.Dispose()
+                                              End Sub)
+        CallPrivate(f, "btn_Docsearch_m_Click")
+        Assert.Contains("S1\書庫1\C1\F1\見積_0002.pdf", found)
         ' 既存文書からの登録 opens its screen
         Dim title = ""
         WhenShown(Of Docsearch.Frm_crtRegFile)(Sub(c)
