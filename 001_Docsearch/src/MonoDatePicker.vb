@@ -3,7 +3,7 @@
 ''' Mono のときだけ、DropDown の後の ValueChanged で CloseUp を発生させ、選んだ日付を各画面の CloseUp 処理に渡す。
 ''' </summary>
 Friend Module MonoDatePicker
-    Private ReadOnly Hooked As New HashSet(Of DateTimePicker)
+    Private ReadOnly Hooked As New HashSet(Of Form)
     Private ReadOnly Dropped As New HashSet(Of DateTimePicker)
 
     Friend Sub Register()
@@ -13,15 +13,19 @@ Friend Module MonoDatePicker
     End Sub
 
     Private Sub Hook_Forms(sender As Object, e As EventArgs)
+        '日付ピッカーはフォームの生成時にそろうので、フォームごとに一度だけつなぐ
         For Each f As Form In Application.OpenForms
-            Hook_Pickers(f)
+            If Hooked.Add(f) Then
+                AddHandler f.Disposed, Sub() Hooked.Remove(f)
+                Hook_Pickers(f)
+            End If
         Next
     End Sub
 
     Private Sub Hook_Pickers(parent As Control)
         For Each c As Control In parent.Controls
             Dim dtp As DateTimePicker = TryCast(c, DateTimePicker)
-            If dtp IsNot Nothing AndAlso Hooked.Add(dtp) Then
+            If dtp IsNot Nothing Then
                 AddHandler dtp.DropDown, Sub() Dropped.Add(dtp)
                 AddHandler dtp.ValueChanged, Sub()
                                                  If Dropped.Remove(dtp) Then
