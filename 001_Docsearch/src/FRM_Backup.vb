@@ -490,9 +490,9 @@ Public Class Frm_Backup
         rstr = "BackupEndTime=" & Backup_EndTime
         SW.WriteLine(rstr)
 
-        ' Result is written as 0 whenever this sub is reached. Backup_initial_Proc treats any
-        ' other value as an abnormal end.
-        BkResult = 0
+        ' Result is 0 unless a copy before this point failed (Continuflag NG). Backup_initial_Proc
+        ' treats any other value as an abnormal end.
+        BkResult = If(Continuflag = "NG", 1, 0)
         rstr = "Result=" & BkResult.ToString()
         SW.WriteLine(rstr)
 
@@ -690,6 +690,8 @@ Public Class Frm_Backup
         '1秒待つ
         Thread.Sleep(1000)
 
+        ' A copy that failed in an earlier run of this screen does not count against this one.
+        Continuflag = ""
         Call Create_Backupini()
 
         ' Drive items end in a separator, so "E:\" and day "07" give "E:\DocSearchBackup07". A
@@ -721,7 +723,7 @@ Public Class Frm_Backup
         ' left by an earlier run.
         Call RkBackupini_Copy()
 
-        InfoMsg1.Text = "バックアップが正常に終了しました。"
+        InfoMsg1.Text = If(Continuflag = "NG", "バックアップが異常終了しました。", "バックアップが正常に終了しました。")
         InfoMsg1.Update()
         ' The bar is set to the maximum at the end, so it shows full even if the counts and copies
         ' differ.

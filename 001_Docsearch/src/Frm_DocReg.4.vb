@@ -132,12 +132,13 @@ Partial Public Class Frm_DocReg
             deletefile = ""
             ' Runs only after a successful copy, so the scan is never removed without a stored
             ' copy. A failed delete is ignored and registration goes on; deletefile keeps the path
-            ' either way.
+            ' only while the scan is still there.
             If chk_eDocSave.Checked = False Then
                 deletefile = txb_ScanFilePath.Text
                 Try
                     '元のスキャン文書は削除する
                     System.IO.File.Delete(txb_ScanFilePath.Text)
+                    deletefile = ""
                 Catch ex As Exception
 
                 End Try

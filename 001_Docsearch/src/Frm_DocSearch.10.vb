@@ -190,6 +190,8 @@ Partial Public Class Frm_DocSearch
             ' success message appears only when it stayed empty.
             If ErrMsg1.Text = "" Then
                 InfoMsg1.Text = "表示されている内容でデータベースを修正しました"
+                ' The next 修正 or 移動 of this row looks for the line now stored.
+                SaveRecord = TranData
             End If
 
         Catch ex As Exception
@@ -399,6 +401,7 @@ Partial Public Class Frm_DocSearch
             If ErrMsg1.Text <> "" Then
                 Exit Sub
             End If
+            SaveRecord = TranData
             OpeAction = "文書移動"
             OpeParam1 = MoveFromPath
             OpeParam2 = SFolderPath + "\" + FName

@@ -643,6 +643,8 @@ Public Class Frm_EvtSet
         Call Check_InputData()
         ' A failed path check stops here, before any ini file or registry value is written.
         If ErrMsg1.Text <> "" Then Exit Sub
+        ' From here on the screen works on the root being saved.
+        StorageRootPath = txb_StorageRootPath.Text
         '入力された文書格納フォルダに文書格納フォルダに格納されたストレージフォルダが存在するかチェック
         Call Check_StrageFolder()
 
@@ -751,7 +753,7 @@ Public Class Frm_EvtSet
     End Sub
     ''' <summary>
     ''' Walks the storage, archive, cabinet and folder levels under StorageRootPath as loaded from
-    ''' SystemCtl.ini, not the text box. The first branch with no subfolder at the next level sets
+    ''' SystemCtl.ini or being saved, not the text box. The first branch with no subfolder at the next level sets
     ''' the message and ends the walk; an empty root only sets the storage message. Example: with
     ''' root D:\Docs and an empty D:\Docs\S1, the message names \S1 as lacking an archive folder.
     ''' Any exception is swallowed, leaving whatever message was already set.
@@ -1145,8 +1147,8 @@ PDerror:
             '変数へのセットは必要
             ParentName = StorageRootPath & "\" & cbx_StorageName.Text
 
-            ' Child folders are read under the StorageRootPath loaded from SystemCtl.ini, not
-            ' under the text box.
+            ' Child folders are read under the StorageRootPath loaded from SystemCtl.ini or last
+            ' saved, not under the text box.
             Dim subDirectories As String() = System.IO.Directory.GetDirectories(ParentName)    '配下のディレクトリ取得
 
             For Each ChildName As String In subDirectories
@@ -1301,7 +1303,7 @@ PDerror:
             lb_RegPathErr.Text = "ストレージ名に禁則文字が含まれています"
             Exit Sub
         End If
-        ' Uses StorageRootPath as loaded, not the text box.
+        ' Uses StorageRootPath as loaded or last saved, not the text box.
         Dim PathName As String = StorageRootPath        '変数へのセットは必要
         PathName = PathName & "\" & cbx_StorageName.Text
         'ストレージの下の書庫名

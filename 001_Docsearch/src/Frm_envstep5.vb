@@ -194,6 +194,10 @@ Public Class Frm_envstep5
             If Not Directory.Exists(System_Env_Folder) Then
                 Call System.IO.Directory.CreateDirectory(System_Env_Folder)
             End If
+            '文書の種類ごとの項目定義が無いときの初期設定（何も表示しない8項目）
+            If Not File.Exists(System_Env_Folder & "\項目定義_初期設定.csv") Then
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "項目定義_初期設定.csv"), System_Env_Folder & "\項目定義_初期設定.csv")
+            End If
 
             If Not Directory.Exists(System_Log_Folder) Then
                 Call System.IO.Directory.CreateDirectory(System_Log_Folder)

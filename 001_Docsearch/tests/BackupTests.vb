@@ -56,4 +56,35 @@ Public Class BackupTests
         Assert.Empty(Messages)
         menu.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub BackupWithAFailedCopyIsRecordedAndShownAsAbnormal()
+        NewInstalledHome()
+        Dim drive = Dir("usb")
+        Dim top = drive & "/DocSearchBackup" & Today.Day.ToString("00")
+        Directory.CreateDirectory(top)
+        File.WriteAllText(top & "/DB", "")   ' DB の退避先にフォルダが作れない
+        Dim shown = ""
+        WhenShown(Of Frm_Backup)(Sub(f)
+                                     f.CBX_BukDrives.Items.Add(drive)
+                                     f.CBX_BukDrives.SelectedItem = drive
+                                     ' 実行はこのハンドラの後で（エラーの確認に答えられるように）
+                                     f.BeginInvoke(New Action(Sub()
+                                                                  CallPrivate(f, "btn_exec_m_Click")
+                                                                  shown = f.InfoMsg1.Text
+                                                                  CallPrivate(f, "btn_Rtn_m_Click")
+                                                              End Sub))
+                                 End Sub)
+        Dim bukrst = MyProject.Forms.Frm_BukRst
+        bukrst.Show()
+        CallPrivate(bukrst, "btn_Backup_m_Click")
+        CallPrivate(bukrst, "btn_Rtn_m_Click")
+        Assert.Equal("バックアップが異常終了しました。", shown)
+        Assert.Contains("ＤＢフォルダの退避処理でエラーが発生しました", Messages.Single())
+        Assert.Contains("Result=1", File.ReadAllLines(IniFolder & "/RkBackup.ini"))
+        Dim again = MyProject.Forms.Frm_BukRst
+        again.Show()
+        Assert.Equal("異常", again.LB_BKResult5.Text)
+        again.Dispose()
+    End Sub
 End Class

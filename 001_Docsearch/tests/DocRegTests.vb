@@ -24,9 +24,8 @@ Public Class DocRegTests
     Public Sub RegistersTwoScansOfTheSameNameIntoTheStorage()
         Dim f = OpenDocReg()
         For n = 1 To 2
-            Directory.CreateDirectory(Dir("scan/" & n))      '同名の2件目は別のスキャンフォルダから
-            File.WriteAllText(Dir("scan/" & n & "/見積.pdf"), "%PDF-" & n)
-            f.OpenFileDialog1.FileName = Dir("scan/" & n & "/見積.pdf")
+            File.WriteAllText(Dir("scan/見積.pdf"), "%PDF-" & n)    '1件目の登録で消えた名前に新しいスキャン
+            f.OpenFileDialog1.FileName = Dir("scan/見積.pdf")
             WhenDialogShown()
             CallPrivate(f, "btn_inputfile_Click_1")
             If n = 1 Then
@@ -46,7 +45,7 @@ Public Class DocRegTests
         Dim store = Dir("root/S1/書庫1/C1/F1/")
         Assert.Equal("%PDF-1", File.ReadAllText(store & "見積.pdf"))
         Assert.Equal("%PDF-2", File.ReadAllText(store & "見積_0002.pdf"))
-        Assert.False(File.Exists(Dir("scan/2/見積.pdf")))
+        Assert.False(File.Exists(Dir("scan/見積.pdf")))
         Assert.Contains("既に同じファイル名が存在します", Messages.Single())
         Dim db = File.ReadAllLines(Dir("db/DocRegDB.txt"), SJis)
         Assert.Matches("^\d{4}-\d{4}-\d{6},見積書,[^,]*,,,A社,件名1,2024/05/01,1000,,,,,S1\\書庫1\\C1\\F1\\見積\.pdf$", db(0))
@@ -85,6 +84,10 @@ Public Class DocRegTests
                      {f.cbx_KeyItem1.Visible, f.txb_KeyItem1.Visible, f.txb_KeyItem2.Visible, f.cbx_KeyItem2.Visible,
                       f.dtp_KeyItem3.Visible, f.txb_Item3S.Visible, f.txb_KeyItem4.Visible, f.lb_KeyItem5.Visible, f.txb_KeyItem5.Visible})
         Assert.Equal(HorizontalAlignment.Right, f.txb_KeyItem4.TextAlign)
+        ' A kind with no definition of its own (a name being typed) shows the default: no key items.
+        f.cbx_DocKind.Text = "見"
+        Assert.Equal({"項目定義が行われていません", "", "False"}, {f.Errmsg1.Text, f.lb_KeyItem1.Text, f.lb_KeyItem1.Visible.ToString()})
+        Assert.Empty(Messages)
         f.Dispose()
     End Sub
 

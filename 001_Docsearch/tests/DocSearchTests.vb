@@ -137,7 +137,7 @@ Public Class DocSearchTests
     End Sub
 
     <Fact>
-    Public Sub UpdateWritesTheShownKeyWords()
+    Public Sub UpdateWritesTheShownKeyWordsAndAMoveAfterItKeepsThem()
         Dim f = OpenSearch()
         Search(f)
         Pick(f, "請求A.sh")
@@ -146,6 +146,12 @@ Public Class DocSearchTests
         CallPrivate(f, "btn_UPdate_m_Click")
         Assert.Equal("", f.ErrMsg1.Text)
         Assert.Equal(Records(0).Replace("AAA", "AAA2"), Db()(0))
+        ' 移動 of the same shown document, without picking the row again
+        f.cbx_FolderName.SelectedItem = "F2"
+        f.cbx_DocKind.Text = "請求書"
+        CallPrivate(f, "btn_move_m_Click")
+        Assert.Equal("", f.ErrMsg1.Text)
+        Assert.Equal(Records(0).Replace("AAA", "AAA2").Replace("F1", "F2"), Db()(0))
     End Sub
 
     <Fact>

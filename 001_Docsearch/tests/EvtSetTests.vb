@@ -54,6 +54,15 @@ Public Class EvtSetTests
         CallPrivate(f, "btn_FolderCreate_Click")
         Assert.Equal("ストレージ名に禁則文字が含まれています", f.lb_RegPathErr.Text)
         Assert.Equal({"S1"}, Directory.GetDirectories(Dir("root")).Select(AddressOf Path.GetFileName))
+
+        ' After the root is changed and saved, folders are made under the new root.
+        Directory.CreateDirectory(Dir("root2"))
+        f.txb_StorageRootPath.Text = Dir("root2")
+        CallPrivate(f, "btn_Set_m_Click")
+        f.cbx_StorageName.Text = "S2"
+        f.cbx_SyokoName.Text = "書庫B"
+        CallPrivate(f, "btn_FolderCreate_Click")
+        Assert.True(Directory.Exists(Path.Combine(Dir("root2"), "S2", "書庫B")))
         f.Dispose()
     End Sub
 End Class

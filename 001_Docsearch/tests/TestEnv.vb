@@ -30,8 +30,19 @@ Public Module TestEnv
         End Get
     End Property
 
+    ''' <summary>The tests' own registry store (see NewHome).</summary>
+    Private RegistryStore As String
+
     ''' <summary>A fresh HOME and registry; nothing of the program's settings yet.</summary>
     Public Function NewHome() As String
+        ' Mono keeps the user's registry under the HOME the process started with (KeyHandler.user_store),
+        ' which the HOME set below does not move: before the registry is first used, it is pointed at
+        ' the tests' own store, so the running user's entries are left as they were.
+        Dim userStore = GetType(Registry).Assembly.GetType("Microsoft.Win32.KeyHandler")?.GetField("user_store", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        If userStore IsNot Nothing AndAlso RegistryStore Is Nothing Then
+            RegistryStore = Path.Combine(Path.GetTempPath(), "dstest_registry_" & Guid.NewGuid().ToString("N"))
+            userStore.SetValue(Nothing, RegistryStore)
+        End If
         Docsearch.ModalEnable.Register()
         Docsearch.MonoDatePicker.Register()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -63,6 +74,7 @@ Public Module TestEnv
         For Each d As String In {"env", "log", "root", "db", "scan"}
             Directory.CreateDirectory(Dir(d))
         Next
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "項目定義_初期設定.csv"), Dir("env/項目定義_初期設定.csv"))
         Directory.CreateDirectory(IniFolder)
         File.WriteAllLines(IniFolder & "\SystemCommon.ini", {"[RkSystemCommon_Input]",
             "SysteminiFolder=""" & IniFolder & """", "SystemEnvFolder=""" & Dir("env") & """",

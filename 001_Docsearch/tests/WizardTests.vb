@@ -60,6 +60,7 @@ Public Class WizardTests
             Assert.True(Directory.Exists(Dir(d)), d)
         Next
         Assert.False(File.Exists(IniFolder & "\TempSystemctl.ini"))
+        Assert.Equal("KeyItem8,0,,T,,0,0", File.ReadAllLines(Dir("env/項目定義_初期設定.csv")).Last())
         ' Mono's File.Exists ignores MONO_IOMAP's case mapping: the files must carry the readers' names.
         Assert.True(File.Exists(IniFolder & "\SystemCommon.ini"))
         Assert.Equal({"[DocSearchCtl_Input]", "CtlMode=Exec", "StorageRootPath=""" & Dir("root") & """",
