@@ -21,4 +21,14 @@ Public Class SharedClassTests
         Assert.Equal(Dir("env"), common.sysenv)
         Assert.Equal(Dir("log"), common.syslog)
     End Sub
+
+    <Fact>
+    Public Sub CountUpKeepsANameThatStartsWithAnUnderscore()
+        NewHome()
+        File.WriteAllText(Dir("_見積.pdf"), "")
+        Dim newName As Object = Nothing, result As Object = Nothing
+        Call New SameNameReplace.SameNameReplace().TofileCountUp(Dir("_見積.pdf"), newName, result)
+        Assert.Equal(0, result)
+        Assert.Equal(Home & "\_見積_0002.pdf", newName)
+    End Sub
 End Class

@@ -47,11 +47,11 @@ namespace SameNameReplace
                 try
                 {
                     int wkLastpos = FileName.LastIndexOf("_");
-                    // A name starting with "_" gives position 0, which matches neither case, so
-                    // FileNameWOC stays empty and the counter is applied to an empty stem.
+                    // A name starting with "_" gives position 0, which is handled like a name
+                    // without "_", so the whole name is kept as the stem.
                     switch (wkLastpos)
                     {
-                        case var s when s == -1:
+                        case var s when s <= 0:
                             FileNameWOC = FileName;
                             CountedNow = "";
                             break;
