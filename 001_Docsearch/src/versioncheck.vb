@@ -39,7 +39,7 @@ Namespace Global.versioncheck
 
         Private Function Get_ServerText(ByVal Query As String) As String
             Try
-                Dim req As System.Net.HttpWebRequest = CType(System.Net.WebRequest.Create(VupServerURL & Query), System.Net.HttpWebRequest)
+                Dim req As System.Net.WebRequest = System.Net.WebRequest.Create(VupServerURL & Query)
                 req.Timeout = 3000
                 Using res As System.Net.WebResponse = req.GetResponse()
                     Using sr As New System.IO.StreamReader(res.GetResponseStream())
