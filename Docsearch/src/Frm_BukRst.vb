@@ -34,7 +34,9 @@ Public Class Frm_BukRst
         If Continuflag <> "NG" Then
             ' Both log readers use System_Log_Folder, so Get_SystemCommon must run before them.
             Call BackupLog_Proc()
-            Call RestoreLog_Proc()
+            If Continuflag <> "NG" Then
+                Call RestoreLog_Proc()
+            End If
         End If
     End Sub
 
@@ -65,9 +67,9 @@ Public Class Frm_BukRst
         '   IO.FileNotFoundException              指定したファイルが存在しない場合
         '   IO.IOException                        上記以外
         Try
-            ' The two-argument constructor opens the file for read and write with read sharing. A
-            ' read-only file, or one that another process holds open for writing, fails to open.
-            BukrstlogFS = New System.IO.FileStream(Bukrstlog, System.IO.FileMode.Open)
+            ' The file is opened for reading only, and other processes may keep it open for reading
+            ' or writing.
+            BukrstlogFS = New System.IO.FileStream(Bukrstlog, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             ' The log must be written in Shift_JIS. Text in another encoding shows garbled but
             ' does not fail.
             BukrstlogSR = New System.IO.StreamReader(BukrstlogFS, System.Text.Encoding.GetEncoding("shift_jis"))
@@ -85,6 +87,7 @@ Public Class Frm_BukRst
                 "エラーの対処を行ってから再度実行してください",
                 "BackupLog_Proc",
                 System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            Continuflag = "NG"
             ' Disposes the whole form, not only the stream, so this instance cannot be shown
             ' again.
             MyBase.Dispose()
@@ -383,10 +386,10 @@ Public Class Frm_BukRst
         '   IO.FileNotFoundException              指定したファイルが存在しない場合
         '   IO.IOException                        上記以外
         Try
-            RestorelogFS = New System.IO.FileStream(Restorelog, System.IO.FileMode.Open)
+            RestorelogFS = New System.IO.FileStream(Restorelog, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             RestorelogSR = New System.IO.StreamReader(RestorelogFS, System.Text.Encoding.GetEncoding("shift_jis"))
         Catch ex As IO.DirectoryNotFoundException 'バックアップファイル格納ﾌｫﾙﾀﾞが存在しない場合ｴﾗｰ
-            LB_BKDate1.Text = "復元先のログファイル格納フォルダがありません"
+            LB_RstDate.Text = "復元先のログファイル格納フォルダがありません"
             Exit Sub
         Catch ex As IO.FileNotFoundException
             LB_RstDate.Text = "前回までにこのＰＣで復元した履歴はありません"
