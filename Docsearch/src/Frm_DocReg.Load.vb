@@ -99,12 +99,17 @@ Partial Public Class Frm_DocReg
         Filedirectory = "" 'キャビネット階層が空白の場合、生成されたキャビネット格納フォルダの文字を取得
         cbx_StorageName.Items.Clear() 'cbx_StorageNameコンボボックスの中身をクリア(削除)
 
-        ' Directory.GetDirectories throws when this folder does not exist, and nothing here
-        ' catches it.
+        ' Directory.GetDirectories throws when this folder does not exist, and the message below
+        ' is shown then.
         dir = StorageRootPath
         dirName = ""
         'ディレクトリ(フォルダ)の一覧を取得し、文字列の配列を返す
-        dirary = System.IO.Directory.GetDirectories(dir)
+        Try
+            dirary = System.IO.Directory.GetDirectories(dir)
+        Catch ex As Exception
+            Errmsg1.Text = "ストレージフォルダが存在しません "
+            Exit Sub
+        End Try
 
         ' Only the last part of each listed path is kept: D:\Store\A01 gives A01.
         For Each f As String In dirary
@@ -169,6 +174,7 @@ Partial Public Class Frm_DocReg
                             ' Starting a file path opens it in the program associated with its
                             ' extension.
                             td.Start()
+                            td.Dispose()
                         End If
                     Catch ex As Exception
                         MessageBox.Show("登録対象文書のOpen処理でエラーが発生しました。" & Microsoft.VisualBasic.vbCrLf & "エラー内容：" & ex.Message & Microsoft.VisualBasic.vbCrLf &
@@ -300,8 +306,7 @@ Partial Public Class Frm_DocReg
         txb_ScanFilePath.Text = ""
         OpenFileDialog1.InitialDirectory = ScanFolderPath
 
-        OpenFileDialog1.ShowDialog()
-        If OpenFileDialog1.FileName = "" Then
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK OrElse OpenFileDialog1.FileName = "" Then
             Exit Sub
 
         Else

@@ -95,11 +95,11 @@ Public Module TestEnv
         AnswerMessages(MsgAnswer)
     End Sub
 
-    ''' <summary>Closes the next file or folder dialog (under Mono a CommonDialog+DialogForm). Mono keeps
-    ''' FileName / SelectedPath as the test set them before, and the program reads those.</summary>
+    ''' <summary>Accepts the next file or folder dialog (under Mono a CommonDialog+DialogForm) with the
+    ''' FileName / SelectedPath that the test set before, as a person pressing its OK button.</summary>
     Public Sub WhenDialogShown()
         Dim t = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-        GetType(TestEnv).GetMethod("WhenShown").MakeGenericMethod(t).Invoke(Nothing, {New Action(Of Form)(Sub(f) f.DialogResult = DialogResult.Cancel)})
+        GetType(TestEnv).GetMethod("WhenShown").MakeGenericMethod(t).Invoke(Nothing, {New Action(Of Form)(Sub(f) f.AcceptButton.PerformClick())})
     End Sub
 
     ''' <summary>Answers message boxes with the given result until the test ends.</summary>
