@@ -41,6 +41,7 @@ Partial Public Class Frm_DocReg
                 Errmsg1.Text = "書庫フォルダが存在しません "
                 Exit Sub
             End If
+            Errmsg1.Text = ""
             cbx_SyokoName.Focus()
         End If
     End Sub
