@@ -114,6 +114,26 @@ Partial Public Class Frm_DocReg
                 registfilename = StorageRootPath + "\" & filenameForDB
             End If
 
+            'FileStreamオブジェクトの作成
+            Dim fs As System.IO.FileStream = Nothing
+            Dim sw As System.IO.StreamWriter = Nothing
+
+            Dim targetDBFilepath As String
+            ' One fixed register file shared by every registration in DBFolderPath.
+            targetDBFilepath = DBFolderPath & "\DocRegDB.txt"
+
+            Try
+                'ファイルを開く
+                fs = New System.IO.FileStream(targetDBFilepath, System.IO.FileMode.Append)
+                sw = New System.IO.StreamWriter(
+                         fs, System.Text.Encoding.GetEncoding("shift_jis"))
+            Catch ioe As System.IO.IOException
+                MessageBox.Show(targetDBFilepath & "　のOpen処理でエラーが発生しました。" & Chr(13) & Chr(10) & _
+                                "エラー内容：" & ioe.Message() & Chr(13) & Chr(10) & _
+                                "エラーの対処を行ってから再度実行してください", "Put_ScanDocReg2", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
+
             Try
                 Infomsg1.Text = "文書格納先に文書を登録しています"
                 ' Lets the label repaint before the copy blocks the UI thread.
@@ -125,6 +145,7 @@ Partial Public Class Frm_DocReg
                         "エラー内容：" & ex.Message() & Chr(13) & Chr(10) & _
                         "エラーの対処を行ってから再度実行してください", "Put_ScanDocReg_Copy", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' Leaving here keeps the original scan and writes no register line.
+                sw.Close()
                 Exit Sub
             End Try
 
@@ -254,27 +275,6 @@ Partial Public Class Frm_DocReg
             End Select
 
 
-            'FileStreamオブジェクトの作成
-            Dim fs As System.IO.FileStream = Nothing
-            Dim sw As System.IO.StreamWriter = Nothing
-
-            Dim targetDBFilepath As String
-            ' One fixed register file shared by every registration in DBFolderPath.
-            targetDBFilepath = DBFolderPath & "\DocRegDB.txt"
-
-            Try
-                'ファイルを開く
-                fs = New System.IO.FileStream(targetDBFilepath, System.IO.FileMode.Append)
-                sw = New System.IO.StreamWriter(
-                         fs, System.Text.Encoding.GetEncoding("shift_jis"))
-            Catch ioe As System.IO.IOException
-                MessageBox.Show(targetDBFilepath & "　のOpen処理でエラーが発生しました。" & Chr(13) & Chr(10) & _
-                                "エラー内容：" & ioe.Message() & Chr(13) & Chr(10) & _
-                                "エラーの対処を行ってから再度実行してください", "Put_ScanDocReg2", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
-            End Try
-
-
             Dim now1 As DateTime
             now1 = Now
             '登録文字列を作成
@@ -387,9 +387,8 @@ Skip1:
     End Sub
 
     ''' <summary>
-    ''' Each dropped path is written to the text box in turn, so the last one remains. If any path
-    ''' is not an existing file, the loop exits before Effect is set, so the drop is refused. The
-    ''' text box still shows that path.
+    ''' Each dragged path is checked in turn. If any path is not an existing file, the loop exits
+    ''' before Effect is set, so the drop is refused. The text box is set only on drop.
     ''' </summary>
     Private Sub frm_DocReg_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -400,7 +399,6 @@ Skip1:
 
 
             For Each fileName In fileNames
-                txb_ScanFilePath.Text = fileName
                 'ファイルチェック
                 If Not System.IO.File.Exists(fileName) Then
                     Exit Sub
@@ -408,6 +406,19 @@ Skip1:
             Next
             'ドラッグカーソルを表示
             e.Effect = DragDropEffects.Copy
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Each dropped path is written to the text box in turn, so the last one remains.
+    ''' </summary>
+    Private Sub frm_DocReg_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            Dim fileNames() As String =
+                CType(e.Data.GetData(DataFormats.FileDrop), String())
+            For Each fileName As String In fileNames
+                txb_ScanFilePath.Text = fileName
+            Next
         End If
     End Sub
 

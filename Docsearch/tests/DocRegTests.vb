@@ -75,6 +75,26 @@ Public Class DocRegTests
     End Sub
 
     <Fact>
+    Public Sub RegisterFileHeldOpenKeepsTheScanAndStoresNothing()
+        Dim f = OpenDocReg()
+        File.WriteAllText(Dir("scan/見積.pdf"), "%PDF-1")
+        f.OpenFileDialog1.FileName = Dir("scan/見積.pdf")
+        WhenDialogShown()
+        CallPrivate(f, "btn_inputfile_Click_1")
+        f.cbx_StorageName.SelectedItem = "S1"
+        f.cbx_SyokoName.SelectedItem = "書庫1"
+        f.cbx_CabinetName.SelectedItem = "C1"
+        f.cbx_FolderName.SelectedItem = "F1"
+        Using held As New FileStream(Dir("db/DocRegDB.txt"), FileMode.Create, FileAccess.Write, FileShare.None)   ' 他のプログラムが開いている
+            CallPrivate(f, "btn_exec_m_Click")
+        End Using
+        Assert.Contains("のOpen処理でエラーが発生しました", Messages.Single())
+        Assert.True(File.Exists(Dir("scan/見積.pdf")))
+        Assert.False(File.Exists(Dir("root/S1/書庫1/C1/F1/見積.pdf")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub KindLaysOutListTextDateAndNumberKeys()
         Dim f = OpenDocReg()
         f.cbx_DocKind.SelectedItem = "見積書"
