@@ -17,7 +17,7 @@ Partial Public Class Frm_DocSearch
         RecivedText = New DocSearchDialog()
         RecivedText.Text = avEditText
 
-        Me.ShowDialog()
+        Me.ShowDialog(avOwner)
 
         Return RecivedText
 
@@ -32,10 +32,11 @@ Partial Public Class Frm_DocSearch
         DataGridView1.ColumnHeadersHeight = 24
 
         ' Order matters here. input_Field_Clear runs after IntitialProc and sets some of the same
-        ' buttons again, so its values win. For example, btn_Search ends up visible.
+        ' buttons again, so its values win. btn_Search is then hidden again until the load completes.
         IntitialProc()
 
         input_Field_Clear()
+        btn_Search.Visible = False
 
         'ALLキーアイテムを非表示にする()
         AllKeyItem_Hide()
@@ -255,7 +256,7 @@ Partial Public Class Frm_DocSearch
 
         btn_move_e.Visible = True
         btn_move.Visible = False
-        btn_BindOpen_m.Visible = False
+        btn_move_m.Visible = False
 
     End Sub
 
