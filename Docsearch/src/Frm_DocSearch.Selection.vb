@@ -200,7 +200,7 @@ Partial Public Class Frm_DocSearch
         btn_Rtn_m.Location = New Point(1140, 7)
 
         btn_Savefile.Location = New Point(1112, 600)
-        btn_Savefile_m.Location = New Point(1114, 600)
+        btn_Savefile_m.Location = New Point(1112, 600)
     End Sub
 
     Private Sub btn_Rtn_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_Rtn.MouseMove
