@@ -336,6 +336,9 @@ Partial Public Class Frm_DocSearch
     Public Sub eDocOpen()
 
         Dim rowIndex As Integer
+        If Me.DataGridView1.CurrentCell Is Nothing Then
+            Exit Sub
+        End If
         rowIndex = Me.DataGridView1.CurrentCell.RowIndex
         Dim documentpath As String = StorageRootPath + "\" & Me.DataGridView1(13, rowIndex).Value
 
@@ -396,10 +399,15 @@ Partial Public Class Frm_DocSearch
             ' points at a different row.
             deletepdfpath = Me.DataGridView1(13, deleterow.Index).Value
             deletetimestmp = Me.DataGridView1(0, deleterow.Index).Value
+            Try
+                Me.Deletepdf(deletepdfpath)
+            Catch ex As Exception
+                ErrMsg1.Text = deletepdfpath & " の削除でエラーが発生しました：" & ex.Message
+                Continue For
+            End Try
             Me.DeleteTimeStamplist.Add(deletetimestmp)
 
             Me.DataGridView1.Rows.RemoveAt(deleterow.Index)
-            Me.Deletepdf(deletepdfpath)
         Next
 
         ' The DB file is rewritten only after all selected rows are handled, in one pass.
