@@ -38,14 +38,14 @@ Partial Public Class Frm_SearchItemEdit
         DocKindlist = New List(Of String)
         DocKindfile = System_Env_Folder & "\文書の種類.csv"
         Try
-            ' If reading the CSV fails, the error is swallowed and the box stays empty, because
-            ' Items was cleared above and this loop never runs.
+            ' If reading the CSV fails, the error is shown in a message box and the box stays
+            ' empty, because Items was cleared above and this loop never runs.
             Call Master.StackDBlist(DocKindfile, DocKindlist)
             For Each sb As String In DocKindlist
                 Me.cbx_DocKind.Items.Add(sb)
             Next
         Catch ex As Exception
-
+            MessageBox.Show("文書の種類を読み込めませんでした" & vbCrLf & vbCrLf & ex.Message, "読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     '　戻る　ボタン　押下時のコード
@@ -317,6 +317,7 @@ Partial Public Class Frm_SearchItemEdit
         Try
             ' e.Handled is not set, so Delete still edits the text in the box as usual.
             If e.KeyCode = Keys.Delete Then
+                If cbx_DocKind.Text <> "" AndAlso MessageBox.Show("「" & cbx_DocKind.Text & "」を削除しますか？" & vbCrLf & "フォルダ内のファイルもすべて削除されます", "削除の確認", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) <> Windows.Forms.DialogResult.Yes Then Exit Sub
                 ' Only the drop-down list changes here; 文書の種類.csv is not rewritten by this
                 ' handler.
                 Dim DelKind As String = cbx_DocKind.Text    'Mono では選択中の項目を除くと Text も空になる
@@ -363,17 +364,18 @@ Partial Public Class Frm_SearchItemEdit
         DeleteString = Me.cbx_Item8.SelectedItem
     End Sub
     Private Sub cbx_Item1_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item1.KeyDown
-        ' Removes DeleteString, not the text typed in the box. If the last selection was made in
-        ' another item, that value is usually not in these lists and nothing is removed. With
+        ' Removes the choice selected in this box, not the text typed in the box. With
         ' duplicates, one press removes one copy.
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item1.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item1.SelectedItem
             cbx_Item1.Items.Remove(DeleteString)
             cbx_KeyItem1.Items.Remove(DeleteString)
             lbx_Item1.Items.Remove(DeleteString)
         End If
     End Sub
     Private Sub cbx_Item2_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item2.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item2.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item2.SelectedItem
             cbx_Item2.Items.Remove(DeleteString)
             cbx_KeyItem2.Items.Remove(DeleteString)
             lbx_Item2.Items.Remove(DeleteString)
@@ -381,21 +383,24 @@ Partial Public Class Frm_SearchItemEdit
 
     End Sub
     Private Sub cbx_Item3_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item3.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item3.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item3.SelectedItem
             cbx_Item3.Items.Remove(DeleteString)
             cbx_KeyItem3.Items.Remove(DeleteString)
             lbx_Item3.Items.Remove(DeleteString)
         End If
     End Sub
     Private Sub cbx_Item4_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item4.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item4.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item4.SelectedItem
             cbx_Item4.Items.Remove(DeleteString)
             cbx_KeyItem4.Items.Remove(DeleteString)
             lbx_Item4.Items.Remove(DeleteString)
         End If
     End Sub
     Private Sub cbx_Item5_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item5.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item5.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item5.SelectedItem
             cbx_Item5.Items.Remove(DeleteString)
             cbx_KeyItem5.Items.Remove(DeleteString)
             lbx_Item5.Items.Remove(DeleteString)
@@ -403,7 +408,8 @@ Partial Public Class Frm_SearchItemEdit
 
     End Sub
     Private Sub cbx_Item6_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item6.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item6.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item6.SelectedItem
             cbx_Item6.Items.Remove(DeleteString)
             cbx_KeyItem6.Items.Remove(DeleteString)
             lbx_Item6.Items.Remove(DeleteString)
@@ -411,7 +417,8 @@ Partial Public Class Frm_SearchItemEdit
 
     End Sub
     Private Sub cbx_Item7_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item7.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item7.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item7.SelectedItem
             cbx_Item7.Items.Remove(DeleteString)
             cbx_KeyItem7.Items.Remove(DeleteString)
             lbx_Item7.Items.Remove(DeleteString)
@@ -419,7 +426,8 @@ Partial Public Class Frm_SearchItemEdit
 
     End Sub
     Private Sub cbx_Item8_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item8.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso cbx_Item8.SelectedItem IsNot Nothing Then
+            DeleteString = Me.cbx_Item8.SelectedItem
             cbx_Item8.Items.Remove(DeleteString)
             Cbx_KeyItem8.Items.Remove(DeleteString)
             lbx_Item8.Items.Remove(DeleteString)

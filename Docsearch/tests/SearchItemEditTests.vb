@@ -57,6 +57,11 @@ Public Class SearchItemEditTests
         Assert.Equal("品名", again.txb_ItemName1.Text)
         Assert.Equal({"A商品", "B商品"}, again.lbx_Item1.Items.Cast(Of String))
         Assert.True(again.rbt_Date3.Checked)
+        ' Delete は確認に「いいえ」と答えると何も消さない
+        MsgAnswer = DialogResult.No
+        CallPrivate(again, "cbx_DocKind_KeyDown", again.cbx_DocKind, New KeyEventArgs(Keys.Delete))
+        Assert.True(Directory.Exists(kindDir))
+        MsgAnswer = DialogResult.Yes
         CallPrivate(again, "cbx_DocKind_KeyDown", again.cbx_DocKind, New KeyEventArgs(Keys.Delete))
         Assert.False(Directory.Exists(kindDir))
         Assert.Empty(again.cbx_DocKind.Items)
