@@ -94,6 +94,11 @@ Partial Public Class Frm_SearchItemEdit
             cbx_DocKind.Focus()
             Exit Sub
         End If
+        If (lb_KeyItem1.Text & lb_KeyItem2.Text & lb_KeyItem3.Text & lb_KeyItem4.Text & lb_KeyItem5.Text & lb_KeyItem6.Text & lb_KeyItem7.Text & lb_KeyItem8.Text & _
+            txb_chr1.Text & txb_chr2.Text & txb_chr3.Text & txb_chr4.Text & txb_chr5.Text & txb_chr6.Text & txb_chr7.Text & txb_chr8.Text).Contains(",") Then
+            ErrMsg1.Text = "項目名・桁数に「,」は使用できません"
+            Exit Sub
+        End If
         ' Only items marked as shown are checked. Hidden items are saved with whatever name, type
         ' and width they hold.
         If rbt_dspon1.Checked = True Then
@@ -522,10 +527,9 @@ Partial Public Class Frm_SearchItemEdit
         If cbx_DocKind.Text = "" Then
             Exit Sub
         End If
-        ' The folder comes from the typed kind text and the file name from the selected entry. The
-        ' two match only when the text is the selected list entry. If nothing is selected,
-        ' SelectedItem is Nothing and adds nothing to the name.
-        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        ' The folder and the file name both come from the kind text, whether it was typed or
+        ' selected from the list.
+        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim objWriter As StreamWriter = Nothing
         Dim pRecord As String
