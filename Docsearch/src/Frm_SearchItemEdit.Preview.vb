@@ -596,6 +596,7 @@ Partial Public Class Frm_SearchItemEdit
                         txb_KeyItem8.ImeMode = ImeMode.Off
                         txb_KeyItem8.TextAlign = HorizontalAlignment.Right
                         dtp_KeyItem8.Visible = False
+                        txb_Item8S.Visible = False
 
 
                     Case "D"
