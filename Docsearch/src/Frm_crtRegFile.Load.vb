@@ -155,9 +155,9 @@ Partial Public Class Frm_crtRegFile
         ' An existing list file can be picked without an overwrite question, and a new name is
         ' accepted too.
         Me.SaveFileDialog1.OverwritePrompt = False  '存在しないファイルを指定した時
-        Me.SaveFileDialog1.ShowDialog()
+        If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' Only an empty FileName counts as no selection.
+        ' A cancelled dialog or an empty FileName counts as no selection.
         If Me.SaveFileDialog1.FileName = "" Then
             '選択無しの場合は戻る
         Else
@@ -318,6 +318,7 @@ Partial Public Class Frm_crtRegFile
                     myProcess.Start()
                 Catch ex As Exception
                 End Try
+                myProcess.Dispose()
 
             End If
         End If
