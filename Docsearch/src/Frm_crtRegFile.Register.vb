@@ -59,11 +59,14 @@ Partial Public Class Frm_crtRegFile
                 DataGridView1.Rows(k).DefaultCellStyle.BackColor = Color.Red
             End If
         Next k
-        ' Both buttons are only enabled here and are never disabled here. Any flagged row leaves
-        ' them in their previous state.
+        ' Both buttons are enabled here when no row is flagged. Any flagged row disables
+        ' them.
         If Errmsg1.Text = "" Then
             btn_PutRegSaveFile.Enabled = True
             btn_DocReg.Enabled = True
+        Else
+            btn_PutRegSaveFile.Enabled = False
+            btn_DocReg.Enabled = False
         End If
     End Sub
     Public Sub Search_RegDB(ByVal DgvfilePath, ByRef RegStatus)
@@ -132,6 +135,7 @@ Partial Public Class Frm_crtRegFile
         ' This must be reset here, because Search_Comma never clears the flag.
         ErrflagCom = ""
         Call Chek_Comma(ErrflagCom)
+        Call Search_Comma(lb_RegDocFilePath.Text, ErrflagCom)
         If ErrflagCom <> "" Then
             Errmsg1.Text = "入力データに , を含めることはできません"
             Continuflag = "NG"
@@ -162,8 +166,8 @@ Partial Public Class Frm_crtRegFile
         Dim DocName As String = Path.GetFileNameWithoutExtension(lb_RegDocFilePath.Text)
         Dim DocExtension As String = Path.GetExtension(lb_RegDocFilePath.Text)
         ' Drops the leading dot, so ".docx" becomes "docx". A path with no extension gives an
-        ' empty string, and Substring(1, -1) then throws ArgumentOutOfRangeException.
-        DocExtension = DocExtension.Substring(1, DocExtension.Length - 1)
+        ' empty string.
+        DocExtension = DocExtension.TrimStart("."c)
         Dim Putdata As String = nowdate + "," + cbx_DocKind.Text + "," + DocName + "," + DocExtension + "," + userID + "," _
                             + KeyItem1 + "," + KeyItem2 + "," + KeyItem3 + "," + KeyItem4 + "," + KeyItem5 + "," _
                             + KeyItem6 + "," + KeyItem7 + "," + KeyItem8 + "," + RegPath(lb_RegDocFilePath.Text)
@@ -203,7 +207,7 @@ Partial Public Class Frm_crtRegFile
                 nowdate = Now.ToString("yyyy-MMdd-HHmmss")
                 arrFiletitle = Path.GetFileNameWithoutExtension(DataGridView1(9, i).Value)
                 arrFileextension = Path.GetExtension(DataGridView1(9, i).Value)
-                arrFileextension = arrFileextension.Substring(1, arrFileextension.Length - 1)
+                arrFileextension = arrFileextension.TrimStart("."c)
                 '20230131キー項目、備考追加に伴う変更を反映
                 Putdata = nowdate & "," & DataGridView1(0, i).Value & "," & arrFiletitle & "," & arrFileextension & "," & userID & "," & DataGridView1(1, i).Value & "," & DataGridView1(2, i).Value & "," & DataGridView1(3, i).Value & "," & DataGridView1(4, i).Value & "," & DataGridView1(5, i).Value & "," & DataGridView1(6, i).Value & "," & DataGridView1(7, i).Value & "," & DataGridView1(8, i).Value & "," & RegPath(DataGridView1(9, i).Value)
                 DataBaselist.Add(Putdata)

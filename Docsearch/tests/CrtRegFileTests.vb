@@ -47,6 +47,18 @@ Public Class CrtRegFileTests
     End Sub
 
     <Fact>
+    Public Sub RegistersADocumentWithoutAnExtension()
+        Dim f = OpenCrtRegFile(False)
+        File.WriteAllText(Dir("root/S1/書庫1/C1/F1/memo"), "m")
+        WhenDialogShown()
+        CallPrivate(f, "btn_RegDocFolder_Click")
+        Pick(f, "memo")
+        CallPrivate(f, "btn_DocReg_m_Click")
+        Assert.Matches("^[^,]*,見積書,memo,,[^,]*,B社,件名memo,.*,S1\\書庫1\\C1\\F1\\memo$", DB().Single())
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub RegistersListFileRowsAndAddedRowsInBulk()
         Dim f = OpenCrtRegFile(True)
         File.WriteAllLines(Dir("list.csv"), {"見積書,A社,件名,,,,,,," & Dir("root/S1/書庫1/C1/F1/a.sh")}, SJis)
