@@ -83,10 +83,9 @@ Public Class Frm_envstep1
     End Sub
 
     Private Sub btn_Envfolder_Click(sender As Object, e As EventArgs) Handles btn_Envfolder.Click
-        FolderBrowserDialog1.ShowDialog()
-        ' A cancelled dialog keeps the earlier SelectedPath, so an empty one leaves the text box
+        ' A cancelled dialog, or an empty SelectedPath, leaves the text box
         ' unchanged.
-        If FolderBrowserDialog1.SelectedPath <> "" Then
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> "" Then
             txb_envfolder.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
