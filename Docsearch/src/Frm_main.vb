@@ -60,8 +60,9 @@ Public Class Frm_main
     Private Sub Frm_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '多重起動のチェック
         If PrevInstance() = True Then
-            ' Dispose does not leave the handler, so the lines below still run.
+            ' Dispose does not leave the handler, so Exit Sub keeps the lines below from running.
             Me.Dispose()
+            Exit Sub
         End If
 
         Drawinitial()                               '画面の初期化
