@@ -248,8 +248,8 @@ Public Class Frm_Restore
             If getparam.StartsWith("BackupFolder=") Then
                 If settinglen - 13 > 0 Then
                     ' After this, TXB_BKFolder_Path holds the path recorded in the file, not
-                    ' necessarily the folder that was picked or typed. The callers then copy this
-                    ' text into BackupFolder.
+                    ' necessarily the folder that was picked or typed. The drive-selection caller
+                    ' then copies this text into BackupFolder.
                     TXB_BKFolder_Path.Text = getparam.Substring(13, settinglen - 13)
                     BackupFolder = TXB_BKFolder_Path.Text
                 End If
@@ -508,10 +508,9 @@ Public Class Frm_Restore
     End Sub
 
     ''' <summary>
-    ''' Re-enables the path boxes. Edits there change only what is written to RkRestore.ini,
-    ''' SystemCommon.ini and the restore log. The copy destinations come from StorageRootPath,
-    ''' DBFolderPath, System_Ini_Folder, System_Env_Folder and System_Log_Folder, which the boxes do
-    ''' not update.
+    ''' Re-enables the path boxes. Edits there are written to RkRestore.ini, SystemCommon.ini and
+    ''' the restore log. Create_Restoreini copies the non-empty storage, DB, Env and Log boxes into
+    ''' the copy destinations; the ini destination stays System_Ini_Folder.
     ''' </summary>
     Private Sub BTN_No_Click(sender As Object, e As EventArgs) Handles BTN_No.Click
         TXB_RstStorage_Path.Enabled = True
@@ -546,14 +545,18 @@ Public Class Frm_Restore
         Restore_StartTime = System.DateTime.Now
         strset3 = "RestoreStartTime=" & Restore_StartTime
         sw3.WriteLine(strset3)
+        If TXB_RstStorage_Path.Text <> "" Then StorageRootPath = TXB_RstStorage_Path.Text
         strset3 = "StorageRootPath=" & TXB_RstStorage_Path.Text
         sw3.WriteLine(strset3)
+        If TXB_RstDBFolder_Path.Text <> "" Then DBFolderPath = TXB_RstDBFolder_Path.Text
         strset3 = "DBFilePath=" & TXB_RstDBFolder_Path.Text
         sw3.WriteLine(strset3)
         strset3 = "SysteminiFolder=" & TXB_RstIniFolder_Path.Text
         sw3.WriteLine(strset3)
+        If TXB_RstEnvFolder_Path.Text <> "" Then System_Env_Folder = TXB_RstEnvFolder_Path.Text
         strset3 = "SystemEnvFolder=" & TXB_RstEnvFolder_Path.Text
         sw3.WriteLine(strset3)
+        If TXB_RstLogFolder_Path.Text <> "" Then System_Log_Folder = TXB_RstLogFolder_Path.Text
         strset3 = "SystemLogFolder=" & TXB_RstLogFolder_Path.Text
         sw3.WriteLine(strset3)
         strset3 = "BackupFolder=" & BackupFolder
@@ -724,6 +727,7 @@ Public Class Frm_Restore
         ' Unlike the drive-selection path, there is no existence check here. A missing
         ' RkBackup.ini reaches the FileNotFoundException branch, which disposes the form.
         Get_Buk_Backupini(Backupini)
+        If Me.IsDisposed Then Exit Sub
 
         BTN_No.Show()
         BTN_Yes.Show()
@@ -734,8 +738,9 @@ Public Class Frm_Restore
             Create_SystemCommon()
         End If
 
-        ' BackupFolder becomes the recorded path if the record has a BackupFolder key, because the
-        ' parse above overwrote the text box.
+        ' The parse above may overwrite the text box with the recorded path, so the picked folder
+        ' is put back and used as BackupFolder.
+        TXB_BKFolder_Path.Text = strorage
         BackupFolder = TXB_BKFolder_Path.Text
 
         LB_RstMsg1.Text = "復元先は上記の内容でいいですか？"
@@ -823,16 +828,20 @@ Public Class Frm_Restore
         ProgressBar1.Maximum = TotalFileCount
         ProgressBar1.Value = 0
 
+        btn_Rtn_m.Enabled = False
         ' Writes the start record before any copying, so the start time is taken before the copy.
         ' FileMode.Create replaces the record of any earlier restore.
         Create_Restoreini()
+        If Me.IsDisposed Then Exit Sub
+        Dim Restoreini_Data As Byte() = File.ReadAllBytes(System_Ini_Folder + "\RkRestore.ini")
 
         Restore_Storage()
         Restore_DBFile()
         ' Copies into System_Ini_Folder, which also holds RkRestore.ini written just above. A file
-        ' of that name in the backup's ini folder would replace it before Result_Restoreini
-        ' appends.
+        ' of that name in the backup's ini folder would replace it, so the record is written back
+        ' before Result_Restoreini appends.
         Restore_iniFolder()
+        File.WriteAllBytes(System_Ini_Folder + "\RkRestore.ini", Restoreini_Data)
         Restore_EnvFolder()
         Restore_LogFolder()
 
@@ -850,6 +859,7 @@ Public Class Frm_Restore
         Application.DoEvents()
         Action = "復元"
         Put_OpeLog(Action)
+        btn_Rtn_m.Enabled = True
 
     End Sub
 

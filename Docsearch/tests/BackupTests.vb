@@ -58,6 +58,35 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub RestoreFromAMovedBackupCopiesFromTheFolderPicked()
+        NewInstalledHome()
+        Directory.CreateDirectory(Dir("root/2024"))
+        File.WriteAllText(Dir("root/2024/a.pdf"), "A")
+        Directory.CreateDirectory(Dir("usb"))
+        Dim backup = MyProject.Forms.Frm_Backup
+        backup.Show()
+        backup.CBX_BukDrives.Items.Add(Dir("usb"))
+        backup.CBX_BukDrives.SelectedItem = Dir("usb")
+        CallPrivate(backup, "btn_exec_m_Click")
+        backup.Dispose()
+        ' 媒体が別の場所に付いた：RkBackup.ini の BackupFolder はもう無い
+        Directory.Move(Dir("usb"), Dir("usb2"))
+        File.Delete(Dir("root/2024/a.pdf"))
+        Dim f = MyProject.Forms.Frm_Restore
+        f.Show()
+        CallPrivate(f, "BTN_OK_Click")
+        f.TXB_BKFolder_Path.Text = ""
+        f.CBX_BukDrives.SelectedIndex = 0
+        f.FolderBrowserDialog1.SelectedPath = Dir("usb2/DocSearchBackup" & Today.Day.ToString("00"))
+        WhenDialogShown()
+        CallPrivate(f, "BTN_BackupSelect_Click")
+        CallPrivate(f, "BTN_Yes_Click")
+        CallPrivate(f, "btn_exec_Click_1")
+        Assert.Equal("A", File.ReadAllText(Dir("root/2024/a.pdf")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub BackupWithAFailedCopyIsRecordedAndShownAsAbnormal()
         NewInstalledHome()
         Dim drive = Dir("usb")
