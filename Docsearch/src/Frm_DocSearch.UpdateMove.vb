@@ -432,8 +432,7 @@ Partial Public Class Frm_DocSearch
             Exit Sub
         End If
         SaveFileDialog1.Filter = "|*.csv"
-        SaveFileDialog1.ShowDialog()
-        If SaveFileDialog1.FileName <> "" Then
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK AndAlso SaveFileDialog1.FileName <> "" Then
             ' When the chosen file already exists, the dialog opens a second time with the
             ' overwrite prompt on. Anything but OK stops without writing.
             If System.IO.File.Exists(SaveFileDialog1.FileName) Then

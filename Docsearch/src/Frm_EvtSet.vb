@@ -402,8 +402,7 @@ Public Class Frm_EvtSet
 
         ' FolderBrowserDialog4 is shared with the log folder button, so it opens on whichever of
         ' the two paths was picked last.
-        FolderBrowserDialog4.ShowDialog()
-        If FolderBrowserDialog4.SelectedPath <> "" Then txb_envfolder.Text = FolderBrowserDialog4.SelectedPath
+        If FolderBrowserDialog4.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog4.SelectedPath <> "" Then txb_envfolder.Text = FolderBrowserDialog4.SelectedPath
     End Sub
 
     Private Sub btn_logfolder_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_logfolder.MouseMove
@@ -421,8 +420,7 @@ Public Class Frm_EvtSet
         ErrMsg1.Text = ""
         InfoMsg1.Text = "設定内容を変更した場合は、[設定内容を保存]ボタンをクリックしてください"
 
-        FolderBrowserDialog4.ShowDialog()
-        If FolderBrowserDialog4.SelectedPath <> "" Then txb_logfolder.Text = FolderBrowserDialog4.SelectedPath
+        If FolderBrowserDialog4.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog4.SelectedPath <> "" Then txb_logfolder.Text = FolderBrowserDialog4.SelectedPath
     End Sub
 
     Private Sub btn_StorageRootPath_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_StorageRootPath.MouseMove
@@ -439,8 +437,7 @@ Public Class Frm_EvtSet
         ErrMsg1.Text = ""
         InfoMsg1.Text = "設定内容を変更した場合は、[設定内容を保存]ボタンをクリックしてください"
 
-        FolderBrowserDialog1.ShowDialog()
-        If FolderBrowserDialog1.SelectedPath <> "" Then txb_StorageRootPath.Text = FolderBrowserDialog1.SelectedPath
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> "" Then txb_StorageRootPath.Text = FolderBrowserDialog1.SelectedPath
     End Sub
 
     Private Sub btn_DBFolderPath_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_DBFolderPath.MouseMove
@@ -458,8 +455,7 @@ Public Class Frm_EvtSet
         ErrMsg1.Text = ""
         InfoMsg1.Text = "設定内容を変更した場合は、[設定内容を保存]ボタンをクリックしてください"
 
-        FolderBrowserDialog2.ShowDialog()
-        If FolderBrowserDialog2.SelectedPath <> "" Then TXB_DBFolder_Path.Text = FolderBrowserDialog2.SelectedPath
+        If FolderBrowserDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog2.SelectedPath <> "" Then TXB_DBFolder_Path.Text = FolderBrowserDialog2.SelectedPath
 
     End Sub
 
@@ -478,8 +474,7 @@ Public Class Frm_EvtSet
         ErrMsg1.Text = ""
         InfoMsg1.Text = "設定内容を変更した場合は、設定内容を保存ボタンをクリックしてください"
 
-        FolderBrowserDialog3.ShowDialog()
-        If FolderBrowserDialog3.SelectedPath <> "" Then
+        If FolderBrowserDialog3.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog3.SelectedPath <> "" Then
             txb_ScanFolderPath.Text = FolderBrowserDialog3.SelectedPath
             ' Unlike the other path buttons, this also updates the ScanFolderPath field at once.
             ScanFolderPath = txb_ScanFolderPath.Text

@@ -240,7 +240,7 @@ Partial Public Class Frm_crtRegFile
 
     Private Sub btn_RegDocFolder_Click(sender As Object, e As EventArgs) Handles btn_RegDocFolder.Click
         '一括登録データファイル格納フォルダ
-        Me.FolderBrowserDialog1.ShowDialog()
+        If Me.FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         If Me.FolderBrowserDialog1.SelectedPath = "" Then
             '選択無しの場合は戻る

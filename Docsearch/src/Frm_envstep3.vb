@@ -63,8 +63,7 @@ Public Class Frm_envstep3
         Me.btn_StorageRootPath.BackColor = System.Drawing.Color.FromArgb(CType(CType(147, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(203, Byte), Integer))
     End Sub
     Private Sub btn_StorageRootPath_Click(sender As Object, e As EventArgs) Handles btn_StorageRootPath.Click
-        FolderBrowserDialog1.ShowDialog()
-        If FolderBrowserDialog1.SelectedPath <> "" Then
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> "" Then
             txb_StorageRootPath.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub

@@ -73,8 +73,7 @@ Public Class Frm_envstep4
         Me.btn_DBfolder.BackColor = System.Drawing.Color.FromArgb(CType(CType(147, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(203, Byte), Integer))
     End Sub
     Private Sub btn_DBfolder_Click(sender As Object, e As EventArgs) Handles btn_DBfolder.Click
-        FolderBrowserDialog1.ShowDialog()
-        If FolderBrowserDialog1.SelectedPath <> "" Then
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> "" Then
             txb_DBfolder.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub

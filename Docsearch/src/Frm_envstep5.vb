@@ -105,9 +105,8 @@ Public Class Frm_envstep5
     End Sub
 
     Private Sub btn_Scanfolder_Click(sender As Object, e As EventArgs) Handles btn_Scanfolder.Click
-        FolderBrowserDialog1.ShowDialog()
-        ' An empty selected path leaves the text box unchanged.
-        If FolderBrowserDialog1.SelectedPath <> "" Then
+        ' A cancelled dialog or an empty selected path leaves the text box unchanged.
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FolderBrowserDialog1.SelectedPath <> "" Then
             txb_Scanfolder.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub

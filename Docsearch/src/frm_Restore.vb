@@ -708,10 +708,9 @@ Public Class Frm_Restore
         btn_exec.Visible = False
         btn_exec_m.Visible = False
 
-        ' The dialog result is ignored. After a cancel, SelectedPath still holds the last
-        ' selection, so an earlier folder is used again. It is empty only if nothing was ever
+        ' A cancelled dialog changes nothing. SelectedPath is empty only if nothing was ever
         ' picked.
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim strorage = FolderBrowserDialog1.SelectedPath
         If strorage = "" Then Exit Sub
         TXB_BKFolder_Path.Text = FolderBrowserDialog1.SelectedPath

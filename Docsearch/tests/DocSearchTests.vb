@@ -174,11 +174,8 @@ Public Class DocSearchTests
         f.cbx_DocKind.Text = "請求書"
         Search(f)
         f.SaveFileDialog1.FileName = Dir("out.csv")
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(d) d.GetType().Name = "DialogForm").ToList().ForEach(Sub(d) d.DialogResult = DialogResult.OK)
-        t.Start()
+        WhenDialogShown()
         CallPrivate(f, "btn_Savefile_m_Click")
-        t.Dispose()
         Assert.Equal({Records(0), Records(1)}, File.ReadAllLines(Dir("out.csv"), SJis).OrderBy(Function(s) s))
     End Sub
 
