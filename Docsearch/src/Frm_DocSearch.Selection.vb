@@ -154,10 +154,15 @@ Partial Public Class Frm_DocSearch
         cbx_CabinetName.Items.Clear()
         cbx_FolderName.Items.Clear()
         Dim rootPath As String = StorageRootPath
-        ' Throws DirectoryNotFoundException when the root folder does not exist, and nothing in
-        ' this method catches it. Names appear in the order the file system returns them, with no
-        ' sorting.
-        Dim directories() As String = IO.Directory.GetDirectories(rootPath)
+        ' A root folder that does not exist shows the message below. Names appear in the order
+        ' the file system returns them, with no sorting.
+        Dim directories() As String
+        Try
+            directories = IO.Directory.GetDirectories(rootPath)
+        Catch ex As Exception
+            Me.ErrMsg1.Text = "ストレージフォルダが存在しません "
+            Exit Sub
+        End Try
         For Each dirPath As String In directories
             '項目に追加
             cbx_StorageName.Items.Add(IO.Path.GetFileName(dirPath))
