@@ -70,9 +70,9 @@ Partial Public Class Frm_DocSearch
         ' Each dropdown is cleared before its file is checked, so a kind with no file shows an
         ' empty list rather than the previous kind's entries.
         Dim buf As String
-        ' The list file is System_Env_Folder\<kind text>\項目名N_<selected kind>.csv, with N as a
+        ' The list file is System_Env_Folder\<kind text>\項目名N_<kind text>.csv, with N as a
         ' full-width digit. The name must match exactly or the dropdown stays empty.
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             ' Paramlist is replaced for each file, so only that file's lines reach the dropdown.
@@ -86,7 +86,7 @@ Partial Public Class Frm_DocSearch
         '項目名2
         cbx_KeyItem2.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -99,7 +99,7 @@ Partial Public Class Frm_DocSearch
         '項目名3
         cbx_KeyItem3.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -112,7 +112,7 @@ Partial Public Class Frm_DocSearch
         '項目名4
         cbx_KeyItem4.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -125,7 +125,7 @@ Partial Public Class Frm_DocSearch
         '項目名5
         cbx_KeyItem5.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -137,7 +137,7 @@ Partial Public Class Frm_DocSearch
 
         '項目名6
         cbx_KeyItem6.Items.Clear()
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -150,7 +150,7 @@ Partial Public Class Frm_DocSearch
         '項目名7
         cbx_KeyItem7.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)
@@ -163,7 +163,7 @@ Partial Public Class Frm_DocSearch
         '項目名8
         Cbx_KeyItem8.Items.Clear()
 
-        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        buf = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８" & "_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(buf) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(buf, Paramlist)

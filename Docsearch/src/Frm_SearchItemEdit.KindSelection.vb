@@ -13,7 +13,7 @@ Partial Public Class Frm_SearchItemEdit
         ' empty list and not the previous kind's values.
         lbx_Item1.Items.Clear()
         '項目内容
-        Dim fn_Item1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item1) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -58,7 +58,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem2.Items.Clear()
         lbx_Item2.Items.Clear()
         '項目内容
-        Dim fn_Item2 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名２_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item2 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名２_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item2) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -92,7 +92,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem3.Items.Clear()
         lbx_Item3.Items.Clear()
         '項目内容
-        Dim fn_Item3 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名３_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item3 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名３_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item3) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -126,7 +126,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem4.Items.Clear()
         lbx_Item4.Items.Clear()
         '項目内容
-        Dim fn_Item4 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名４_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item4 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名４_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item4) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -160,7 +160,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem5.Items.Clear()
         lbx_Item5.Items.Clear()
         '項目内容
-        Dim fn_Item5 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名５_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item5 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名５_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item5) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -194,7 +194,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem6.Items.Clear()
         lbx_Item6.Items.Clear()
         '項目内容
-        Dim fn_Item6 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名６_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item6 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名６_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item6) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -228,7 +228,7 @@ Partial Public Class Frm_SearchItemEdit
         cbx_KeyItem7.Items.Clear()
         lbx_Item7.Items.Clear()
         '項目内容
-        Dim fn_Item7 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名７_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item7 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名７_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item7) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream
@@ -262,7 +262,7 @@ Partial Public Class Frm_SearchItemEdit
         Cbx_KeyItem8.Items.Clear()
         lbx_Item8.Items.Clear()
         '項目内容
-        Dim fn_Item8 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名８_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim fn_Item8 = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名８_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(fn_Item8) Then
             Dim sreadfile As System.IO.StreamReader = Nothing
             Dim fs_CopyItem As System.IO.FileStream

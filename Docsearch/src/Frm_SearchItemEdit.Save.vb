@@ -561,7 +561,7 @@ Partial Public Class Frm_SearchItemEdit
         For ix As Integer = 0 To cbx_Item2.Items.Count - 1 Step 1
             ItemItems.Add(cbx_Item2.Items(ix))
         Next
-        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim objWriter As StreamWriter = Nothing
         Dim pRecord As String
@@ -592,7 +592,7 @@ Partial Public Class Frm_SearchItemEdit
         For ix As Integer = 0 To cbx_Item3.Items.Count - 1 Step 1
             ItemItems.Add(cbx_Item3.Items(ix))
         Next
-        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim objWriter As StreamWriter = Nothing
         Dim pRecord As String
@@ -623,7 +623,7 @@ Partial Public Class Frm_SearchItemEdit
         For ix As Integer = 0 To cbx_Item4.Items.Count - 1 Step 1
             ItemItems.Add(cbx_Item4.Items(ix))
         Next
-        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim objWriter As StreamWriter = Nothing
         Dim pRecord As String
@@ -654,7 +654,7 @@ Partial Public Class Frm_SearchItemEdit
         For ix As Integer = 0 To cbx_Item5.Items.Count - 1 Step 1
             ItemItems.Add(cbx_Item5.Items(ix))
         Next
-        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim pFileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim objWriter As StreamWriter = Nothing
         Dim pRecord As String
@@ -694,10 +694,10 @@ Partial Public Class Frm_SearchItemEdit
             System_Env_Folder_File.Add(CType(cbx_Item6.Items(Count_Folder), String))
         Next
 
-        ' The kind's Text names the subfolder and its SelectedItem becomes the file-name suffix. A
+        ' The kind's Text names the subfolder and becomes the file-name suffix. A
         ' missing subfolder raises DirectoryNotFoundException, which is an IOException, so it is
         ' reported, not created.
-        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６" & "_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim strm As StreamWriter = Nothing
         Dim i2 As String
@@ -740,7 +740,7 @@ Partial Public Class Frm_SearchItemEdit
         For Count_Folder = 0 To cbx_Item7.Items.Count - 1
             System_Env_Folder_File.Add(CType(cbx_Item7.Items(Count_Folder), String))
         Next
-        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７" & "_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim strm As StreamWriter = Nothing
         Dim i2 As String
@@ -779,7 +779,7 @@ Partial Public Class Frm_SearchItemEdit
             System_Env_Folder_File.Add(CType(cbx_Item8.Items(Count_Folder), String))
         Next
 
-        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８" & "_" & cbx_DocKind.SelectedItem & ".csv"
+        swFile1 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８" & "_" & cbx_DocKind.Text & ".csv"
         Dim fs As FileStream
         Dim strm As StreamWriter = Nothing
         Dim i2 As String

@@ -6,12 +6,12 @@ Partial Public Class Frm_crtRegFile
 
     ''' <summary>
     ''' Each of the eight key combos is refilled from its own list file, named from the document
-    ''' kind text, the item number and the selected kind. If a file is missing, that combo is left
+    ''' kind text and the item number. If a file is missing, that combo is left
     ''' empty rather than keeping the old kind's items.
     ''' </summary>
     Sub Stack_cbxItem()
         cbx_KeyItem1.Items.Clear()
-        Dim StackFile As String = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim StackFile As String = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             ' A new list per field keeps one field's items from carrying into the next.
             Paramlist = New List(Of String)
@@ -22,7 +22,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem2.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名２_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名２_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -32,7 +32,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem3.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名３_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名３_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -42,7 +42,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem4.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名４_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名４_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -52,7 +52,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem5.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名５_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名５_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -62,7 +62,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem6.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名６_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名６_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -72,7 +72,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         cbx_KeyItem7.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名７_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名７_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
@@ -82,7 +82,7 @@ Partial Public Class Frm_crtRegFile
         End If
 
         Cbx_KeyItem8.Items.Clear()
-        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名８_" & cbx_DocKind.SelectedItem & ".csv"
+        StackFile = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名８_" & cbx_DocKind.Text & ".csv"
         If IO.File.Exists(StackFile) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(StackFile, Paramlist)
