@@ -74,6 +74,11 @@ Partial Public Class Frm_DocReg
             Dim filenameForDB As String = savefolder & "\" & txb_DocName.Text & Extention    'SQL登録文書名称
             Dim fileName As String = StorageRootPath + "\" & filenameForDB       '文書格納先のファイル名称
             Dim registfilename As String = ""           '書類内容ファイル複写先パス＋新ファイル名
+            ' A comma would split the path over two fields of the register line.
+            If filenameForDB.Contains(",") Then
+                Errmsg1.Text = "入力データに , を含めることはできません"
+                Exit Sub
+            End If
 
             Dim result As Integer
             'チェック

@@ -241,6 +241,11 @@ Partial Public Class Frm_crtRegFile
                 ' duplicate check and the CSV output both rely on this column.
                 value(9) = txb_RegDocFolder.Text + "\" & lbx_RegFileName.Items(lbx_RegFileName.SelectedIndices(rcount))
 
+                ' A comma would split the path over two fields of the list and register lines.
+                If value(9).Contains(",") Then
+                    Errmsg1.Text = "入力データに , を含めることはできません"
+                    Exit Sub
+                End If
                 ' The result comes back only through Errmsg1.Text. On a duplicate, rows already
                 ' added in this loop stay in the grid and nothing is removed from the lists.
                 Check_RegPath_Daburi(value(9))
