@@ -147,6 +147,7 @@ Public Class Frm_Restore
 
             BTN_BackupSelect.Enabled = True
 
+            Dim strorage = TXB_BKFolder_Path.Text
             Dim Backupini = TXB_BKFolder_Path.Text + "\RkBackup.ini"
 
             ' When the folder has no RkBackup.ini, no message is shown and the Yes/No buttons stay
@@ -165,6 +166,9 @@ Public Class Frm_Restore
                 If Not File.Exists(SysComPath + "\SystemCommon.ini") Then
                     Create_SystemCommon()
                 End If
+                ' The parse above may overwrite the text box with the recorded path, so the
+                ' checked folder is put back and used as BackupFolder.
+                TXB_BKFolder_Path.Text = strorage
                 BackupFolder = TXB_BKFolder_Path.Text
                 LB_RstMsg1.Text = "復元先は上記の内容でいいですか？"
             End If
@@ -248,8 +252,8 @@ Public Class Frm_Restore
             If getparam.StartsWith("BackupFolder=") Then
                 If settinglen - 13 > 0 Then
                     ' After this, TXB_BKFolder_Path holds the path recorded in the file, not
-                    ' necessarily the folder that was picked or typed. The drive-selection caller
-                    ' then copies this text into BackupFolder.
+                    ' necessarily the folder that was picked or typed. The drive-selection and folder
+                    ' buttons then put that folder back and copy it into BackupFolder.
                     TXB_BKFolder_Path.Text = getparam.Substring(13, settinglen - 13)
                     BackupFolder = TXB_BKFolder_Path.Text
                 End If
