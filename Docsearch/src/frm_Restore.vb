@@ -147,7 +147,7 @@ Public Class Frm_Restore
 
             BTN_BackupSelect.Enabled = True
 
-            Dim strorage = TXB_BKFolder_Path.Text
+            Dim BKFolder = TXB_BKFolder_Path.Text
             Dim Backupini = TXB_BKFolder_Path.Text + "\RkBackup.ini"
 
             ' When the folder has no RkBackup.ini, no message is shown and the Yes/No buttons stay
@@ -168,7 +168,7 @@ Public Class Frm_Restore
                 End If
                 ' The parse above may overwrite the text box with the recorded path, so the
                 ' checked folder is put back and used as BackupFolder.
-                TXB_BKFolder_Path.Text = strorage
+                TXB_BKFolder_Path.Text = BKFolder
                 BackupFolder = TXB_BKFolder_Path.Text
                 LB_RstMsg1.Text = "復元先は上記の内容でいいですか？"
             End If
@@ -715,8 +715,8 @@ Public Class Frm_Restore
         ' A cancelled dialog changes nothing. SelectedPath is empty only if nothing was ever
         ' picked.
         If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Dim strorage = FolderBrowserDialog1.SelectedPath
-        If strorage = "" Then Exit Sub
+        Dim BKFolder = FolderBrowserDialog1.SelectedPath
+        If BKFolder = "" Then Exit Sub
         TXB_BKFolder_Path.Text = FolderBrowserDialog1.SelectedPath
         If TXB_BKFolder_Path.Text = "" Then
             BTN_Yes.Enabled = False
@@ -743,7 +743,7 @@ Public Class Frm_Restore
 
         ' The parse above may overwrite the text box with the recorded path, so the picked folder
         ' is put back and used as BackupFolder.
-        TXB_BKFolder_Path.Text = strorage
+        TXB_BKFolder_Path.Text = BKFolder
         BackupFolder = TXB_BKFolder_Path.Text
 
         LB_RstMsg1.Text = "復元先は上記の内容でいいですか？"
