@@ -336,33 +336,6 @@ Partial Public Class Frm_SearchItemEdit
         End Try
     End Sub
 
-    Private Sub cbx_Item1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item1.SelectedIndexChanged
-        ' DeleteString is shared by all eight item boxes and holds the choice last selected in any
-        ' of them.
-        DeleteString = Me.cbx_Item1.SelectedItem
-    End Sub
-
-    Private Sub cbx_Item2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item2.SelectedIndexChanged
-        DeleteString = Me.cbx_Item2.SelectedItem
-    End Sub
-    Private Sub cbx_Item3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item3.SelectedIndexChanged
-        DeleteString = Me.cbx_Item3.SelectedItem
-    End Sub
-    Private Sub cbx_Item4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item4.SelectedIndexChanged
-        DeleteString = Me.cbx_Item4.SelectedItem
-    End Sub
-    Private Sub cbx_Item5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item5.SelectedIndexChanged
-        DeleteString = Me.cbx_Item5.SelectedItem
-    End Sub
-    Private Sub cbx_Item6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item6.SelectedIndexChanged
-        DeleteString = Me.cbx_Item6.SelectedItem
-    End Sub
-    Private Sub cbx_Item7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item7.SelectedIndexChanged
-        DeleteString = Me.cbx_Item7.SelectedItem
-    End Sub
-    Private Sub cbx_Item8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_Item8.SelectedIndexChanged
-        DeleteString = Me.cbx_Item8.SelectedItem
-    End Sub
     Private Sub cbx_Item1_KeyDown(sender As Object, e As KeyEventArgs) Handles cbx_Item1.KeyDown
         ' Removes the choice selected in this box, not the text typed in the box. With
         ' duplicates, one press removes one copy.
