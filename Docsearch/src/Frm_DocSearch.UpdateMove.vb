@@ -227,9 +227,10 @@ Partial Public Class Frm_DocSearch
             Exit Sub
         End If
         ' With exactly one match, that line is replaced and the full list is written back to
-        ' DBFilePath.
-        DataBaselist(wRowno) = TranData
-        PutMasterlist.PutDBlist(DBFilePath, DataBaselist)
+        ' DBFilePath. The list is changed on a copy, so a write that throws leaves it as stored.
+        Dim NewList As New List(Of String)(DataBaselist)
+        NewList(wRowno) = TranData
+        PutMasterlist.PutDBlist(DBFilePath, NewList)
         DB_Stack()
     End Sub
 
@@ -368,7 +369,9 @@ Partial Public Class Frm_DocSearch
         End Try
 
         ' From here on the file already sits in the target folder. The grid and the record store
-        ' are brought in line with it afterwards.
+        ' are brought in line with it afterwards. SaveRecord takes the new line only once the
+        ' store is rewritten.
+        Dim OldRecord As String = SaveRecord
         Try
 
             ' Column 13 holds the path relative to StorageRootPath, because MoveFromPath is
@@ -397,7 +400,7 @@ Partial Public Class Frm_DocSearch
 
             DBUPDate(TranData)
             ' ErrMsg1 was cleared at the start, so a non-empty text here means DBUPDate did not
-            ' rewrite the record. In that case no log entry is made.
+            ' rewrite the record. In that case no log entry is made, and Finally moves the file back.
             If ErrMsg1.Text <> "" Then
                 Exit Sub
             End If
@@ -417,6 +420,13 @@ Partial Public Class Frm_DocSearch
                                      MessageBoxButtons.OK,
                                      MessageBoxIcon.Error)
             Continuflag = "NG"
+        Finally
+            ' While the store still holds the old line, the file and the grid go back to where it
+            ' points, so the document stays found.
+            If SaveRecord = OldRecord Then
+                File.Move(SFolderPath + "\" + FName, MoveFromPath)
+                DataGridView1.Item(13, SRowno).Value = MoveFromPath.Replace(StorageRootPath & "\", "")
+            End If
         End Try
 
 

@@ -169,6 +169,24 @@ Public Class DocSearchTests
     End Sub
 
     <Fact>
+    Public Sub MoveWhoseRecordIsNotUpdatedPutsTheFileBack()
+        Dim f = OpenSearch()
+        File.AppendAllLines(Dir("db") & "/DocRegDB.txt", {Records(0)}, SJis)   ' 同じ記録が二重に入っている
+        f.DB_Stack()
+        Search(f)
+        Dim picked = RowOf(f, "請求A.sh")
+        Pick(f, "請求A.sh")
+        f.cbx_FolderName.SelectedItem = "F2"
+        f.cbx_DocKind.Text = "請求書"
+        AnswerMessages(DialogResult.Yes)
+        CallPrivate(f, "btn_move_m_Click")
+        Assert.Equal("合致するデータが複数見つかりました", f.ErrMsg1.Text)
+        Assert.True(File.Exists(Dir("root") & "/S1/B1/C1/F1/請求A.sh"))
+        Assert.Equal({Records(0), Records(0)}, Db().Where(Function(l) l.EndsWith("請求A.sh")))
+        Assert.Equal("S1\B1\C1\F1\請求A.sh", f.DataGridView1(13, picked).Value)
+    End Sub
+
+    <Fact>
     Public Sub ExportWritesTheFoundRecords()
         Dim f = OpenSearch()
         f.cbx_DocKind.Text = "請求書"
