@@ -6,11 +6,11 @@ Partial Public Class Frm_DocSearch
 #Region "OR"
 
     Sub Search_KeyWord_OR()
-        ' Joining all 24 inputs gives "" only when every one is empty. In that case the method
-        ' does nothing: Selectedlist is left as it was and the grid is not redrawn.
+        ' Joining the keys and start values gives "" only when no condition applies: an end value
+        ' without its start is none, as in the AND search. In that case the method does nothing:
+        ' Selectedlist is left as it was and the grid is not redrawn.
         If KeyItem1 & KeyItem2 & KeyItem3 & KeyItem4 & KeyItem5 & KeyItem6 & KeyItem7 & KeyItem8 _
-         & KeyItem1S & KeyItem2S & KeyItem3S & KeyItem4S & KeyItem5S & KeyItem6S & KeyItem7S & KeyItem8S _
-         & KeyItem1E & KeyItem2E & KeyItem3E & KeyItem4E & KeyItem5E & KeyItem6E & KeyItem7E & KeyItem8E <> "" Then
+         & KeyItem1S & KeyItem2S & KeyItem3S & KeyItem4S & KeyItem5S & KeyItem6S & KeyItem7S & KeyItem8S <> "" Then
             Try
                 ' Every condition that applies adds its matches to the same WorkList, and the union
                 ' is copied back into Selectedlist at the end.
@@ -37,7 +37,7 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                     ' If only the end value (KeyItem1E) is filled, neither this branch nor the one
-                    ' above runs, so the end-only condition is ignored.
+                    ' above runs, so the end-only condition is ignored, as in the AND search.
                     If KeyItem1S <> "" And KeyItem1E <> "" Then  'Item1S及びItem1Eの両方に指定がある場合は範囲の指定があった物として選択する
                         For Ix = 0 To Selectedlist.Count - 1
                             Record = Selectedlist.Item(Ix)
@@ -284,9 +284,7 @@ Partial Public Class Frm_DocSearch
                         Next
                     End If
                 End If
-                ' A record that matched several keys is copied once. If no condition applied to
-                ' any key, WorkList is still the empty list from the start, so Selectedlist becomes
-                ' empty and the grid reports no matches.
+                ' A record that matched several keys is copied once.
                 Selectedlist = New List(Of String)      'WorkListを書き戻す前にSelectedlistをクリア
                 Dim lastsearchrecord As String = ""     '最近の検索レコードを一時保管する
                 'WorkListを１件ずつSelectedlistへ書き戻す処理

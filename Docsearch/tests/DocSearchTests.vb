@@ -103,6 +103,14 @@ Public Class DocSearchTests
     End Sub
 
     <Fact>
+    Public Sub OrSearchWithOnlyAnEndDateKeepsTheOtherFilters()
+        Dim f = OpenSearch()
+        f.cbx_DocKind.Text = "請求書"
+        f.txb_Item3E.Text = "2024/01/31"   ' 発行日の終わりだけ
+        Assert.Equal("請求B.sh 請求A.sh", Search(f))
+    End Sub
+
+    <Fact>
     Public Sub DetailOfARowKeepsItsFields()
         Dim f = OpenSearch()
         Search(f)
