@@ -237,9 +237,9 @@ Partial Public Class Frm_crtRegFile
                 value(6) = KeyItem6
                 value(7) = KeyItem7
                 value(8) = KeyItem8
-                ' Column 9 holds the full path built from the folder text and the file name. The
+                ' Column 9 holds the full path from the path list, at the name's index. The
                 ' duplicate check and the CSV output both rely on this column.
-                value(9) = txb_RegDocFolder.Text + "\" & lbx_RegFileName.Items(lbx_RegFileName.SelectedIndices(rcount))
+                value(9) = lbx_filepaths.Items(lbx_RegFileName.SelectedIndices(rcount))
 
                 ' A comma would split the path over two fields of the list and register lines.
                 If value(9).Contains(",") Then
@@ -255,16 +255,16 @@ Partial Public Class Frm_crtRegFile
                 DataGridView1.Rows.Add(value)
             Next
 
-            ' Only the item at SelectedIndex is removed, from both lists at the same index, so
+            ' Every appended item is removed, last first, from both lists at the same index, so
             ' they stay aligned.
-            If lbx_RegFileName.SelectedIndex >= 0 Then
+            For rcount As Integer = lbx_RegFileName.SelectedIndices.Count - 1 To 0 Step -1
                 Dim selInx As Integer
-                selInx = lbx_RegFileName.SelectedIndex
+                selInx = lbx_RegFileName.SelectedIndices(rcount)
                 lbx_RegFileName.Items.RemoveAt(selInx)
                 lbx_filepaths.Items.RemoveAt(selInx)
                 lb_lbx_RegFileName_Count.Text = "表示されている個数 " & lbx_RegFileName.Items.Count.ToString & " 個"
                 btn_PutRegSaveFile.Enabled = True
-            End If
+            Next
 
         Catch excep As Exception
             MessageBox.Show("登録対象文書の一覧追加処理でエラーが発生しました。" + ControlChars.NewLine _

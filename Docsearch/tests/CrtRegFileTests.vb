@@ -92,6 +92,20 @@ Public Class CrtRegFileTests
     End Sub
 
     <Fact>
+    Public Sub AppendsSeveralPickedFilesByTheirListedPaths()
+        Dim f = OpenCrtRegFile(True)
+        Pick(f, "a.sh")
+        f.lbx_RegFileName.SetSelected(f.lbx_RegFileName.Items.IndexOf("b.txt"), True)
+        f.txb_RegDocFolder.Text = Dir("root")   ' 一覧を出した後でフォルダ欄を書き換えた
+        CallPrivate(f, "btn_fileAppend_Click")
+        Assert.Empty(f.lbx_RegFileName.Items)
+        Assert.Empty(f.lbx_filepaths.Items)
+        Assert.Equal({"a.sh", "b.txt"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) Path.GetFileName(CStr(r.Cells(9).Value))).OrderBy(Function(n) n))
+        Assert.All(f.DataGridView1.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.True(File.Exists(CStr(r.Cells(9).Value))))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub RegisteredDocumentIsFoundAndOpenedFromTheSearch()
         Dim f = OpenCrtRegFile(False)
         Pick(f, "a.sh")
