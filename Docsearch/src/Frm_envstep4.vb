@@ -28,8 +28,8 @@ Public Class Frm_envstep4
     End Sub
     Public Sub Get_TempSystemCtl_ini()
         GetTempctlini.SystemCtl(TempSystemctlfile)
-        ' Any exception, such as a missing key making Replace fail, ends reading at that point,
-        ' and the later fields keep their previous values.
+        ' A missing key reads as empty. Any exception ends reading at that point, and the later
+        ' fields keep their previous values.
         Try
             CtlMode = GetTempctlini.CtlMode
             System_Env_Folder = GetTempctlini.SystemEnvFolder
@@ -94,8 +94,8 @@ Public Class Frm_envstep4
         End If
 
         Try
-            ' A path that cannot be created, such as an unreachable share, throws into the empty
-            ' Catch, and the wizard stays on this step.
+            ' A path that cannot be created, such as an unreachable share, throws into the Catch,
+            ' which shows the error, and the wizard stays on this step.
             If System.IO.Directory.Exists(txb_DBfolder.Text) = False Then
                 System.IO.Directory.CreateDirectory(txb_DBfolder.Text)
             End If
@@ -110,7 +110,7 @@ Public Class Frm_envstep4
             Application.DoEvents() 'Mono: Dispose で出た終了通知を次の画面が受け取って閉じないよう、ここで処理しておく
             Frm_envstep5.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -41,8 +41,7 @@ Public Class Frm_envstep5
 
         Call GetTempctlini.SystemCtl(TempSystemctlfile)
 
-        ' Any failure, such as a Nothing value from the reader, is swallowed. The fields after the
-        ' failing one keep their earlier values.
+        ' Any failure is swallowed. The fields after the failing one keep their earlier values.
         Try
 
             CtlMode = GetTempctlini.CtlMode
@@ -186,8 +185,8 @@ Public Class Frm_envstep5
             Exit Sub
         End If
 
-        ' Any exception from creating a folder or writing a file is swallowed. SaveFlag then stays
-        ' False, the finish button stays hidden, and closing shows the not-saved notice.
+        ' Any exception from creating a folder or writing a file is shown, as in step 1. SaveFlag
+        ' then stays False, the finish button stays hidden, and closing shows the not-saved notice.
         Try
             '環境設定
             If Not Directory.Exists(System_Env_Folder) Then
@@ -252,7 +251,7 @@ Public Class Frm_envstep5
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

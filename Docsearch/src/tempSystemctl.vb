@@ -3,13 +3,14 @@ Namespace Global.tempSystemctl
     ''' 環境設定ウィザードの一時ファイル（TempSystemctl.ini）の取得
     ''' </summary>
     Public Class GetTempSystemCtlin
-        Public CtlMode As String
-        Public SystemEnvFolder As String
-        Public SystemLogFolder As String
-        Public StorageRootPath As String
-        Public DBFolderPath As String
-        Public ScanFolderPath As String
-        Public ScanPop As String
+        ' A key missing from the file reads as empty, so the steps read every later key too.
+        Public CtlMode As String = ""
+        Public SystemEnvFolder As String = ""
+        Public SystemLogFolder As String = ""
+        Public StorageRootPath As String = ""
+        Public DBFolderPath As String = ""
+        Public ScanFolderPath As String = ""
+        Public ScanPop As String = ""
 
         Public Sub SystemCtl(ByVal FilePath As String)
             Dim lines As New List(Of String)

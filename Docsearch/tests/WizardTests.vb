@@ -80,6 +80,30 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub Step4KeepsTheKeysAfterAMissingOneAndStep5ShowsAFailedSave()
+        NewHome()
+        Directory.CreateDirectory(IniFolder)
+        File.WriteAllLines(IniFolder & "\TempSystemctl.ini", {"SystemLogFolder=""" & Dir("log") & """",
+            "StorageRootPath=""" & Dir("root") & """"}, SJis)   ' 環境フォルダの行がない
+        Dim afterSave As List(Of String) = Nothing, finish As Boolean = True
+        WhenShown(Of Frm_envstep5)(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                        f.txb_Scanfolder.Text = Dir("scan")
+                                                                        CallPrivate(f, "btn_Set_m_Click")
+                                                                        afterSave = Messages.ToList()
+                                                                        finish = f.btn_End_m.Visible
+                                                                        f.Dispose()
+                                                                    End Sub)))
+        AnswerMessages()
+        Dim step4 = MyProject.Forms.Frm_envstep4
+        step4.Show()
+        step4.txb_DBfolder.Text = Dir("db")
+        step4.btn_Next.PerformClick()
+        Assert.Contains("SystemLogFolder=""" & Dir("log") & """", File.ReadAllLines(IniFolder & "\TempSystemctl.ini", SJis))
+        Assert.Single(afterSave)
+        Assert.False(finish)
+    End Sub
+
+    <Fact>
     Public Sub BackFromStep4ReopensStep3WithItsSavedFolder()
         NewHome()
         Directory.CreateDirectory(IniFolder)
