@@ -690,9 +690,15 @@ Public Class Frm_Backup
         '1秒待つ
         Thread.Sleep(1000)
 
+        ' The copies below let clicks through (DoEvents), so 実行 and 戻る are off until the
+        ' backup ends.
+        btn_exec_m.Enabled = False
+        btn_Rtn_m.Enabled = False
         ' A copy that failed in an earlier run of this screen does not count against this one.
         Continuflag = ""
         Call Create_Backupini()
+        ' A record that cannot be opened disposes the form, and nothing is copied.
+        If Me.IsDisposed Then Exit Sub
 
         ' Drive items end in a separator, so "E:\" and day "07" give "E:\DocSearchBackup07". A
         ' later month on the same day reuses that folder. Files are overwritten, and files no
@@ -708,6 +714,7 @@ Public Class Frm_Backup
         ' Result_Backupini must run before Put_Log, because it sets Backup_EndTime and BkResult,
         ' and Put_Log writes both into the CSV line.
         Call Result_Backupini()
+        If Me.IsDisposed Then Exit Sub
 
         Call Put_Log()
 
@@ -732,6 +739,8 @@ Public Class Frm_Backup
         Application.DoEvents()
         Action = "退避"
         Call Put_OpeLog(Action)
+        btn_exec_m.Enabled = True
+        btn_Rtn_m.Enabled = True
     End Sub
 
     Private Sub btn_exec_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_exec.MouseMove

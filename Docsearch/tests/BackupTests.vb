@@ -87,6 +87,23 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub BackupWhoseRecordCannotBeOpenedCopiesNothing()
+        NewInstalledHome()
+        Dim drive = Dir("usb")
+        Directory.CreateDirectory(drive)
+        AnswerMessages()
+        Dim f = MyProject.Forms.Frm_Backup
+        f.Show()
+        f.CBX_BukDrives.Items.Add(drive)
+        f.CBX_BukDrives.SelectedItem = drive
+        Using held As New FileStream(IniFolder & "/RkBackup.ini", FileMode.Create, FileAccess.Write, FileShare.None)   ' 他のプログラムが開いている
+            CallPrivate(f, "btn_exec_m_Click")
+        End Using
+        Assert.Contains("のOpen処理でエラーが発生しました", Messages.Single())
+        Assert.False(Directory.Exists(drive & "/DocSearchBackup" & Today.Day.ToString("00")))
+    End Sub
+
+    <Fact>
     Public Sub BackupWithAFailedCopyIsRecordedAndShownAsAbnormal()
         NewInstalledHome()
         Dim drive = Dir("usb")
