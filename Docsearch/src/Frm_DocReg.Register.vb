@@ -74,8 +74,10 @@ Partial Public Class Frm_DocReg
             Dim filenameForDB As String = savefolder & "\" & txb_DocName.Text & Extention    'SQL登録文書名称
             Dim fileName As String = StorageRootPath + "\" & filenameForDB       '文書格納先のファイル名称
             Dim registfilename As String = ""           '書類内容ファイル複写先パス＋新ファイル名
-            ' A comma would split the path over two fields of the register line.
-            If filenameForDB.Contains(",") Then
+            ' A comma in the path, the kind or a shown key value would split it over two fields of
+            ' the register line.
+            If filenameForDB.Contains(",") OrElse cbx_DocKind.Text.Contains(",") OrElse grp_ScanDoc.Controls.OfType(Of Control).Any(
+                    Function(c) c.Visible AndAlso Not TypeOf c Is DateTimePicker AndAlso c.Text.Contains(",")) Then
                 Errmsg1.Text = "入力データに , を含めることはできません"
                 Exit Sub
             End If

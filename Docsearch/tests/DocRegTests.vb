@@ -75,7 +75,7 @@ Public Class DocRegTests
     End Sub
 
     <Fact>
-    Public Sub RegisterFileHeldOpenKeepsTheScanAndStoresNothing()
+    Public Sub RefusedRegisterKeepsTheScanAndStoresNothing()
         Dim f = OpenDocReg()
         File.WriteAllText(Dir("scan/見積.pdf"), "%PDF-1")
         f.OpenFileDialog1.FileName = Dir("scan/見積.pdf")
@@ -85,6 +85,12 @@ Public Class DocRegTests
         f.cbx_SyokoName.SelectedItem = "書庫1"
         f.cbx_CabinetName.SelectedItem = "C1"
         f.cbx_FolderName.SelectedItem = "F1"
+        f.cbx_DocKind.SelectedItem = "見積書"
+        f.txb_KeyItem2.Text = "件名,追記"
+        CallPrivate(f, "btn_exec_m_Click")
+        Assert.Equal("入力データに , を含めることはできません", f.Errmsg1.Text)
+        Assert.False(File.Exists(Dir("db/DocRegDB.txt")))
+        f.txb_KeyItem2.Text = "件名"
         Using held As New FileStream(Dir("db/DocRegDB.txt"), FileMode.Create, FileAccess.Write, FileShare.None)   ' 他のプログラムが開いている
             CallPrivate(f, "btn_exec_m_Click")
         End Using
