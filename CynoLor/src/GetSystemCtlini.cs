@@ -114,6 +114,10 @@ namespace CynoLor
                             DBFolderPath = strData.Substring(14, Length - 14 - 1);
                         if (strData.StartsWith("ScanFolderPath=") & Length - 16 > 0)
                             ScanFolderPath = strData.Substring(16, Length - 16 - 1);
+                        if (strData.StartsWith("SiirsakiFileName=") & Length - 17 > 0)
+                            SiirsakiFileName = strData.Substring(17, Length - 17);
+                        if (strData.StartsWith("KasyoCDFileName=") & Length - 16 > 0)
+                            KasyoCDFileName = strData.Substring(16, Length - 16);
                         // Later duplicate keys overwrite earlier ones.
                         if (strData.StartsWith("ScanPop=") & Length - 8 > 0)
                             ScanPop = strData.Substring(8, Length - 8);

@@ -23,6 +23,15 @@ Public Class SharedClassTests
     End Sub
 
     <Fact>
+    Public Sub ControlSettingsReadTheTwoFileNames()
+        NewHome()
+        File.WriteAllLines(Dir("SystemCtl.ini"), {"[DocSearchCtl_Input]", "CtlMode=Exec", "SiirsakiFileName=仕入先.csv", "KasyoCDFileName=箇所CD.csv"}, SJis)
+        Dim ctl As New CynoLor.GetSystemCtlini()
+        ctl.SystemCtl(Home)
+        Assert.Equal({"Exec", "仕入先.csv", "箇所CD.csv"}, {ctl.CtlMode, ctl.SiirsakiFileName, ctl.KasyoCDFileName})
+    End Sub
+
+    <Fact>
     Public Sub CountUpKeepsANameThatStartsWithAnUnderscore()
         NewHome()
         File.WriteAllText(Dir("_見積.pdf"), "")
