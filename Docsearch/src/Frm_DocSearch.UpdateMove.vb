@@ -82,6 +82,14 @@ Partial Public Class Frm_DocSearch
             Exit Sub
         End Try
 
+        ' A comma in the kind or a shown key value would split it over two fields of the stored
+        ' line, as in 登録.
+        If cbx_DocKind.Text.Contains(",") OrElse grp_ScanDoc.Controls.OfType(Of Control).Any(
+                Function(c) c.Visible AndAlso Not TypeOf c Is DateTimePicker AndAlso c.Text.Contains(",")) Then
+            ErrMsg1.Text = "入力データに , を含めることはできません"
+            Exit Sub
+        End If
+
         ' The document kind may be changed here, unlike in the move, which rejects a different
         ' kind.
         DataGridView1.Item(1, SRowno).Value = cbx_DocKind.Text
@@ -175,8 +183,8 @@ Partial Public Class Frm_DocSearch
 
             Dim SKey As String = DataGridView1.Item(0, SRowno).Value
 
-            ' TranData joins the 14 grid columns with plain commas and no quoting. A comma inside
-            ' any field changes the field count of the stored line.
+            ' TranData joins the 14 grid columns with plain commas and no quoting. A comma in an
+            ' input was refused above.
             DBUPDate(TranData)
 
             OpeAction = "データ修正"

@@ -149,8 +149,12 @@ Public Class DocSearchTests
         Dim f = OpenSearch()
         Search(f)
         Pick(f, "請求A.sh")
-        f.txb_KeyItem1.Text = "AAA2"
+        f.txb_KeyItem1.Text = "AAA,2"
         AnswerMessages(DialogResult.Yes)
+        CallPrivate(f, "btn_UPdate_m_Click")
+        Assert.Equal("入力データに , を含めることはできません", f.ErrMsg1.Text)
+        Assert.Equal(Records, Db())
+        f.txb_KeyItem1.Text = "AAA2"
         CallPrivate(f, "btn_UPdate_m_Click")
         Assert.Equal("", f.ErrMsg1.Text)
         Assert.Equal(Records(0).Replace("AAA", "AAA2"), Db()(0))
