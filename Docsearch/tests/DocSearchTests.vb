@@ -51,6 +51,15 @@ Public Class DocSearchTests
         CallPrivate(f, "DataGridView1_CellContentClick", f.DataGridView1, New DataGridViewCellEventArgs(0, i))
     End Sub
 
+    ''' <summary>Picks 請求A.sh and moves it to folder F2, answering Yes.</summary>
+    Private Sub MoveAToF2(f As Frm_DocSearch)
+        Pick(f, "請求A.sh")
+        f.cbx_FolderName.SelectedItem = "F2"
+        f.cbx_DocKind.Text = "請求書"
+        AnswerMessages(DialogResult.Yes)
+        CallPrivate(f, "btn_move_m_Click")
+    End Sub
+
     Private Function Db() As String()
         Return File.ReadAllLines(Dir("db") & "/DocRegDB.txt", SJis)
     End Function
@@ -170,11 +179,7 @@ Public Class DocSearchTests
     Public Sub MoveToAnotherFolder()
         Dim f = OpenSearch()
         Search(f)
-        Pick(f, "請求A.sh")
-        f.cbx_FolderName.SelectedItem = "F2"
-        f.cbx_DocKind.Text = "請求書"
-        AnswerMessages(DialogResult.Yes)
-        CallPrivate(f, "btn_move_m_Click")
+        MoveAToF2(f)
         Assert.Equal("選択されている文書を移動しました", f.InfoMsg1.Text)
         Assert.True(File.Exists(Dir("root") & "/S1/B1/C1/F2/請求A.sh"))
         Assert.Equal(Records(0).Replace("F1", "F2"), Db()(0))
@@ -187,11 +192,7 @@ Public Class DocSearchTests
         f.DB_Stack()
         Search(f)
         Dim picked = RowOf(f, "請求A.sh")
-        Pick(f, "請求A.sh")
-        f.cbx_FolderName.SelectedItem = "F2"
-        f.cbx_DocKind.Text = "請求書"
-        AnswerMessages(DialogResult.Yes)
-        CallPrivate(f, "btn_move_m_Click")
+        MoveAToF2(f)
         Assert.Equal("合致するデータが複数見つかりました", f.ErrMsg1.Text)
         Assert.True(File.Exists(Dir("root") & "/S1/B1/C1/F1/請求A.sh"))
         Assert.Equal({Records(0), Records(0)}, Db().Where(Function(l) l.EndsWith("請求A.sh")))
